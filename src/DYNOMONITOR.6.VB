@@ -1,0 +1,373 @@
+Imports System.IO.Ports
+Imports Microsoft.VisualBasic.FileIO
+Imports System.Windows.Forms.DataVisualization.Charting
+Imports System.Net.Sockets
+
+Partial Public Class DynoMonitor
+    Inherits System.Windows.Forms.Form
+
+    Private Sub savecal()
+        If System.IO.File.Exists(CalFile) Then
+            Dim myFileInfo As New System.IO.FileInfo(CalFile)
+            Dim myDirectoryInfo As String = myFileInfo.DirectoryName
+            Dim sFileName As String = myFileInfo.Name
+            tempstr = sFileName
+            If InStr(tempstr, ".") <> 0 Then
+                tempstr = Mid(tempstr, 1, InStr(tempstr, ".") - 1) & "BAK" & ".CSV"
+            Else
+                tempstr = tempstr & "BAK" & ".CSV"
+            End If
+            If System.IO.File.Exists(myDirectoryInfo & "\" & tempstr) Then
+                My.Computer.FileSystem.DeleteFile(myDirectoryInfo & "\" & tempstr)
+            End If
+            My.Computer.FileSystem.RenameFile(CalFile, tempstr)
+        End If
+        Using objwriter As New System.IO.StreamWriter(CalFile)
+            objwriter.WriteLine("BelviTec Dynamometer Calibration File, DC5")
+            objwriter.WriteLine("Ver," & ver)
+            objwriter.WriteLine("Mass, " & Str(mass))
+            objwriter.WriteLine("WheelDiam, " & Str(diam))
+            objwriter.WriteLine("FrictQuad," & Str(FrictQuad))
+            objwriter.WriteLine("DynoMaxTrq," & Str(dynoMaxTrq))
+            objwriter.WriteLine("Torque Averaging," & Str(torqueAF))
+            objwriter.WriteLine("Torque Offset," & Str(torqoff))
+            objwriter.WriteLine("Torque Factor," & Str(torqfact))
+            objwriter.WriteLine("FrictOFS," & Str(frictoff))
+            objwriter.WriteLine("FrictFact," & Str(frictfact))
+            objwriter.WriteLine("LastCal," & lastcal)
+            objwriter.WriteLine("Type," & dynotype)
+            objwriter.WriteLine("RollerDiam," & Str(rollerdiam))
+            objwriter.WriteLine("Inertia," & Str(inert))
+            objwriter.WriteLine("ComPort," & Str(compt))
+            objwriter.WriteLine("Fuel Scale Com Port," & Str(fscompt))
+            objwriter.WriteLine("Emissions Com Port," & Str(EmisCompt))
+            For i = 1 To 4
+                objwriter.WriteLine(analabel(i) & "," & Str(anafact(i)))
+            Next
+            For i = 1 To 4
+                objwriter.WriteLine("Analog Offset" & Str(i) & "," & Str(anaofs(i)))
+            Next
+            For i = 1 To 4
+                objwriter.WriteLine("Analog Filter" & Str(i) & "," & Str(anafilt(i)))
+            Next
+            For i = 1 To 4
+                objwriter.WriteLine("Analog Lower Alarm" & Str(i) & "," & Str(anamin(i)))
+            Next
+            For i = 1 To 4
+                objwriter.WriteLine("Analog Upper Alarm" & Str(i) & "," & Str(anamax(i)))
+            Next
+            objwriter.WriteLine("Analog Alarm ARM," & Str(AAlarmArm.Checked))
+            objwriter.WriteLine("T-Graph Max X," & Str(tgrafX))
+            objwriter.WriteLine("T-Graph Max Y," & Str(tgrafY))
+            objwriter.WriteLine("Batch File," & batchname)
+            objwriter.WriteLine("Drive Cycle," & drivecyc)
+            objwriter.WriteLine("Temp," & Str(saetemp))
+            objwriter.WriteLine("Pres," & Str(saepress))
+            objwriter.WriteLine("RH," & Str(saerh))
+            objwriter.WriteLine("SAEAuto," & Str(saeauto))
+            objwriter.WriteLine("LogInt," & Str(saveint))
+            objwriter.WriteLine("DAQ Present," & Str(DAQada))
+            objwriter.WriteLine("DAQ On," & Str(daqon))
+            objwriter.WriteLine("Daq Com port," & Str(daqcompt))
+            objwriter.WriteLine("DAQ Channels," & Str(danach))
+            objwriter.WriteLine("BARF: Batch Autorun," & Str(BarfBox.Checked))
+            objwriter.WriteLine("Metric," & Str(powmaxu))
+            objwriter.WriteLine("TagLine," & tagline)
+            objwriter.WriteLine("Load1," & Str(pload1))
+            objwriter.WriteLine("Load2," & Str(pload2))
+            objwriter.WriteLine("Pull RPM Factor," & Str(prpmfact))
+            objwriter.WriteLine("PullAnaCh," & Str(pgrafanach))
+            objwriter.WriteLine("Pull Mode," & Str(plm))
+            objwriter.WriteLine("Pull RPM Factor," & Str(prpmfactdisp))
+            objwriter.WriteLine("Pull Data File," & pfile)
+            objwriter.WriteLine("Speed Averaging Factor," & Str(speedaf))
+            objwriter.WriteLine("Pull Power Units," & pups)
+            objwriter.WriteLine("Pull Torque Units," & puts)
+            objwriter.WriteLine("Pull Road Factor," & Str(prf))
+            objwriter.WriteLine("Pull Acel Factor," & Str(paf))
+            objwriter.WriteLine("DAQ Cal File," & daqcalfile)
+            objwriter.WriteLine("Printscreen File," & jfile)
+            objwriter.WriteLine("RPM2 Label," & rpm2L)
+            objwriter.WriteLine("RPM2 Factor," & Str(rpm2fact))
+            objwriter.WriteLine("RPM2 Offset," & Str(rpm2off))
+            objwriter.WriteLine("RPM2 Averaging," & Str(rpm2av))
+            objwriter.WriteLine("RPM1 Fact," & Str(rpm1fact))
+            objwriter.WriteLine("GearRatio," & Str(gr))
+
+            objwriter.Write("Controller Cals")
+            For i = 1 To 50
+                objwriter.Write("," & ContCal(i).ToString)
+            Next
+            objwriter.WriteLine()
+
+            objwriter.WriteLine("InertEng," & Str(inerteng))
+            objwriter.WriteLine("Electric?," & Str(Elect))
+            objwriter.WriteLine("Efactor," & Str(EF))
+            objwriter.WriteLine("PullRPM2," & Str(Peng2))
+            objwriter.WriteLine("ComBR," & Str(comBR))
+            objwriter.WriteLine("AutoTemp," & SchT)
+            objwriter.WriteLine("AutoPress," & SchP)
+            objwriter.WriteLine("AutoRH," & SchR)
+            objwriter.WriteLine("TuneCfg," & TuneCal)
+            objwriter.WriteLine("TuneAcc," & Str(Tacc))
+            objwriter.WriteLine("FuelSource," & fSource)
+            objwriter.WriteLine("Gage1," & Str(gage(1)))
+            objwriter.WriteLine("Gage2," & Str(gage(2)))
+            objwriter.WriteLine("Gage3," & Str(gage(3)))
+            objwriter.WriteLine("Gage4," & Str(gage(4)))
+            objwriter.WriteLine("LowRPM1," & Str(lowrpm1))
+            objwriter.WriteLine("IPAddres," & IPAs)
+            objwriter.WriteLine("IPort," & IPorts)
+            objwriter.WriteLine("EmisAnal Type," & Str(EAType))
+            objwriter.WriteLine("OnlineCode," & OLCode)
+            objwriter.WriteLine("IPTrans," & Str(IPTrx))
+            objwriter.WriteLine("IPCal," & Str(IPcal))
+            objwriter.WriteLine("Spare,0")
+            objwriter.WriteLine("Spare,0")
+            objwriter.WriteLine("Spare,0")
+            objwriter.WriteLine("Spare,0")
+            objwriter.WriteLine("Spare,0")
+            objwriter.Close()
+            objwriter.Dispose()
+        End Using
+    End Sub
+    Private WithEvents form2 As form2
+    Private Sub ca() Handles form2.closeAW
+        closeanalogs()
+
+    End Sub
+    Sub closeanalogs()
+        analabel(1) = form2.LB1.Text
+        anafact(1) = Val(form2.UB1.Text)
+        analabel(2) = form2.LB2.Text
+        anafact(2) = Val(form2.UB2.Text)
+        analabel(3) = form2.LB3.Text
+        anafact(3) = Val(form2.UB3.Text)
+        analabel(4) = form2.LB4.Text
+        anafact(4) = Val(form2.UB4.Text)
+        anaofs(1) = Val(form2.OB1.Text)
+        anaofs(2) = Val(form2.OB2.Text)
+        anaofs(3) = Val(form2.OB3.Text)
+        anaofs(4) = Val(form2.OB4.Text)
+        anafilt(1) = Val(form2.FB1.Text)
+        anafilt(2) = Val(form2.FB2.Text)
+        anafilt(3) = Val(form2.FB3.Text)
+        anafilt(4) = Val(form2.FB4.Text)
+        anamin(1) = Val(form2.Amin1.Text)
+        anamin(2) = Val(form2.Amin2.Text)
+        anamin(3) = Val(form2.Amin3.Text)
+        anamin(4) = Val(form2.Amin4.Text)
+        anamax(1) = Val(form2.Amax1.Text)
+        anamax(2) = Val(form2.Amax2.Text)
+        anamax(3) = Val(form2.amax3.Text)
+        anamax(4) = Val(form2.amax4.Text)
+        For i = 1 To 4
+            If anamax(i) < anamin(i) Then
+                atemp = anamax(i)
+                anamax(i) = anamin(i)
+                anamin(i) = atemp
+            End If
+        Next
+        For i = 1 To 4
+            If anamax(i) <= anamin(i) Then
+                anamax(i) = anamin(i) + 1
+            End If
+            If anafact(i) = 0 Then
+                anafact(i) = 1
+            End If
+        Next
+        form2.Hide()
+    End Sub
+    Private WithEvents form3 As Cals
+    Private Sub Ba() Handles form3.closeCW
+        CalBut.PerformClick()
+    End Sub
+    Private Sub Bs() Handles form3.savecalbut
+        inert = Val(form3.TBInert.Text)
+        rollerdiam = Val(form3.TBRollerDiam.Text)
+        torqoff = Val(form3.TextBox1.Text)
+        torqfact = Val(form3.TextBox2.Text)
+        frictoff = Val(form3.TextBox3.Text)
+        frictfact = Val(form3.TextBox4.Text)
+        FrictQuad = Val(form3.TextBox10.Text)
+        saetemp = Val(form3.TextBox7.Text)
+        torqueAF = Val(form3.TextBox8.Text)
+        speedaf = Val(form3.TextBox9.Text)
+        saeauto = form3.SAEON.Checked
+        powmaxu = form3.CbMaxPowUnits.Checked
+        tagline = form3.TBTagLineInput.Text
+        dynotype = form3.TBDynoType.Text
+        IPAs = form3.TBIPA.Text
+        IPorts = form3.TBiPort.Text
+        SchT = form3.TBAT.Text
+        SchP = form3.TBAP.Text
+        SchR = form3.TBAR.Text
+        If form3.CBCalDate.Checked = True Then lastcal = Now.Date
+        If torqueAF < 0 Then torqueAF = 0
+        If torqueAF > 0.99 Then torqueAF = 0.99
+        If speedaf > 0.99 Then speedaf = 0.99
+        If saetemp < 15 Then saetemp = 15
+        If saetemp > 35 Then saetemp = 35
+        saepress = Val(form3.TextBox6.Text)
+        If saepress < 90 Then saepress = 90
+        If saepress > 105 Then saepress = 105
+        saerh = Val(form3.TextBox5.Text)
+        Dim theDialog1 As New SaveFileDialog
+        With theDialog1
+            .FileName = CalFile
+            .DefaultExt = "CSV"
+            .Filter = "CSV|*.csv"
+            .Title = "Save Calibration File"
+        End With
+        If theDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
+            CalFile = theDialog1.FileName
+            savecal()
+        End If
+        theDialog1 = Nothing
+    End Sub
+    Private Sub Bl() Handles form3.Loadcalbut
+        Dim theDialog2 As New OpenFileDialog
+        With theDialog2
+            .FileName = CalFile
+            .DefaultExt = "CSV"
+            .Filter = "CSV|*.csv"
+            .Title = "Load Calibration File"
+        End With
+        If theDialog2.ShowDialog = Windows.Forms.DialogResult.OK Then
+            CalFile = theDialog2.FileName
+            loadcals()
+        End If
+        theDialog2 = Nothing
+        form3.TBInert.Text = inert
+        form3.TBRollerDiam.Text = rollerdiam
+        form3.TextBox9.Text = speedaf
+        form3.TextBox8.Text = torqueAF
+        form3.TextBox1.Text = torqoff
+        form3.TextBox2.Text = torqfact
+        form3.TextBox10.Text = FrictQuad
+        form3.TextBox3.Text = frictoff
+        form3.TextBox4.Text = frictfact
+        form3.TextBox7.Text = saetemp
+        form3.TextBox6.Text = saepress
+        form3.TextBox5.Text = saerh
+        form3.SAEON.Checked = saeauto
+        form3.CbMaxPowUnits.Checked = powmaxu
+        form3.TBTagLineInput.Text = tagline
+        form3.TBDynoType.Text = dynotype
+        form3.TBDTMax.Text = dynoMaxTrq
+        form3.TBR2L.Text = rpm2L
+        form3.TBR2F.Text = rpm2fact
+        form3.TBR2O.Text = rpm2off
+        form3.TBR2A.Text = rpm2av
+        TBDynoType.Text = dynotype
+        form3.TBAT.Text = SchT
+        form3.TBAP.Text = SchP
+        form3.TBAR.Text = SchR
+        form3.TBIPA.Text = IPAs
+        form3.TBiPort.Text = IPorts
+    End Sub
+    Private Sub CalBut_Click(sender As System.Object, e As System.EventArgs) Handles CalBut.Click
+        If form3.Visible = True Then
+            inert = Val(form3.TBInert.Text)
+            inerteng = Val(form3.TBIeng.Text)
+            rollerdiam = Val(form3.TBRollerDiam.Text)
+            torqoff = Val(form3.TextBox1.Text)
+            torqfact = Val(form3.TextBox2.Text)
+            frictoff = Val(form3.TextBox3.Text)
+            frictfact = Val(form3.TextBox4.Text)
+            FrictQuad = Val(form3.TextBox10.Text)
+            saetemp = Val(form3.TextBox7.Text)
+            torqueAF = Val(form3.TextBox8.Text)
+            speedaf = Val(form3.TextBox9.Text)
+            saeauto = form3.SAEON.Checked
+            powmaxu = form3.CbMaxPowUnits.Checked
+            tagline = form3.TBTagLineInput.Text
+            dynotype = form3.TBDynoType.Text
+            dynoMaxTrq = Val(form3.TBDTMax.Text)
+            rpm2L = form3.TBR2L.Text
+            rpm2fact = Val(form3.TBR2F.Text)
+            rpm2off = Val(form3.TBR2O.Text)
+            rpm2av = Val(form3.TBR2A.Text)
+            rpm1fact = Val(form3.TBRPM1Fact.Text)
+            gr = Val(form3.TBGR.Text)
+            EF = Val(form3.TBEF.Text)
+            Elect = form3.CBE.Checked
+            SchT = form3.TBAT.Text
+            SchP = form3.TBAP.Text
+            SchR = form3.TBAR.Text
+            lowrpm1 = Val(form3.TBLA1.Text)
+            IPAs = form3.TBIPA.Text
+            IPorts = form3.TBiPort.Text
+            If gr = 0 Then gr = 1
+            If rpm1fact = 0 Then rpm1fact = 1
+            If form3.CBCalDate.Checked = True Then lastcal = Now.Date
+            If torqueAF < 0 Then torqueAF = 0
+            If torqueAF > 0.99 Then torqueAF = 0.99
+            If speedaf > 0.99 Then speedaf = 0.99
+            If saetemp < 15 Then saetemp = 15
+            If saetemp > 35 Then saetemp = 35
+            saepress = Val(form3.TextBox6.Text)
+            If saepress < 90 Then saepress = 90
+            If saepress > 105 Then saepress = 105
+            saerh = Val(form3.TextBox5.Text)
+            Lrpm2.Text = rpm2L
+            form3.Hide()
+        Else
+            form3.Show()
+            form3.TBInert.Text = inert
+            form3.TBIeng.Text = inerteng
+            form3.TBRollerDiam.Text = rollerdiam
+            form3.TextBox9.Text = speedaf
+            form3.TextBox8.Text = torqueAF
+            form3.TextBox1.Text = torqoff
+            form3.TextBox2.Text = torqfact
+            form3.TextBox3.Text = frictoff
+            form3.TextBox4.Text = frictfact
+            form3.TextBox10.Text = FrictQuad
+            form3.TextBox7.Text = saetemp
+            form3.TextBox6.Text = saepress
+            form3.TextBox5.Text = saerh
+            form3.SAEON.Checked = saeauto
+            form3.CbMaxPowUnits.Checked = powmaxu
+            form3.TBTagLineInput.Text = tagline
+            form3.TBDynoType.Text = dynotype
+            form3.TBDTMax.Text = dynoMaxTrq
+            TBDynoType.Text = dynotype
+            form3.TBR2L.Text = rpm2L
+
+            form3.TBR2F.Text = rpm2fact
+            form3.TBR2O.Text = rpm2off
+            form3.TBR2A.Text = rpm2av
+            form3.TBRPM1Fact.Text = rpm1fact
+
+            form3.TBGR.Text = gr
+            form3.TBEF.Text = EF
+            form3.CBE.Checked = Elect
+            form3.TBAT.Text = SchT
+            form3.TBAP.Text = SchP
+            form3.TBAR.Text = SchR
+            form3.TBLA1.Text = lowrpm1
+            form3.TBIPA.Text = IPAs
+            form3.TBiPort.Text = IPorts
+        End If
+    End Sub
+
+    Private Sub Button5_click(sender As System.Object, e As System.EventArgs) Handles ButSP.Click
+        If CB1.Checked = True Then
+            sendcmd = "R" & RemCmd.Text
+        End If
+        If CB2.Checked = True Then
+            sendcmd = "T" & (Int(10 * Val(RemCmd.Text)) / 10).ToString("F1").Trim
+        End If
+        If CB3.Checked = True Then
+            sendcmd = "S" & Str(Int(gr * Val(RemCmd.Text))).Trim
+        End If
+        If CB4.Checked = True Then
+            sendcmd = "M" & Str(Int(10 * Val(RemCmd.Text))).Trim
+        End If
+        Console.WriteLine(sendcmd)
+        COMout(sendcmd)
+        fl = Val(RemCmd.Text) * 10
+    End Sub
+
+End Class

@@ -1,0 +1,4 @@
+Partial Class DaqCal
+    Inherits System.Windows.Forms.Form
+
+End Class
