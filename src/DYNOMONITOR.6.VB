@@ -131,7 +131,127 @@ Partial Public Class DynoMonitor
             objwriter.Dispose()
         End Using
     End Sub
-    Private WithEvents form2 As form2
+    ''' <summary>
+    ''' Reads CalFile as savecal writes it, line by line in the same order: each value is taken
+    ''' after the first comma of its line, the text before it is ignored but for the analog labels.
+    ''' A missing or unreadable file gives a message and the defaults.
+    ''' </summary>
+    Private Sub loadcals()
+        If Not System.IO.File.Exists(CalFile) Then
+            MsgBox(CalFile & " Does Not Exist. Using Defaults.")
+            Defaults()
+            Exit Sub
+        End If
+        Try
+            Using reader As New System.IO.StreamReader(CalFile)
+                Dim nx As Func(Of String) = Function()
+                                                s = reader.ReadLine
+                                                Return Mid(s, InStr(s, ",") + 1, Len(s) - 1)
+                                            End Function
+                reader.ReadLine()
+                ver = nx()
+                mass = Val(nx())
+                diam = Val(nx())
+                FrictQuad = Val(nx())
+                dynoMaxTrq = Val(nx())
+                torqueAF = Val(nx())
+                torqoff = Val(nx())
+                torqfact = Val(nx())
+                frictoff = Val(nx())
+                frictfact = Val(nx())
+                lastcal = nx()
+                dynotype = nx()
+                rollerdiam = Val(nx())
+                inert = Val(nx())
+                compt = Val(nx())
+                fscompt = Val(nx())
+                EmisCompt = Val(nx())
+                For i = 1 To 4
+                    anafact(i) = Val(nx())
+                    analabel(i) = Mid(s, 1, InStr(s, ",") - 1)
+                Next
+                For i = 1 To 4
+                    anaofs(i) = Val(nx())
+                Next
+                For i = 1 To 4
+                    anafilt(i) = Val(nx())
+                Next
+                For i = 1 To 4
+                    anamin(i) = Val(nx())
+                Next
+                For i = 1 To 4
+                    anamax(i) = Val(nx())
+                Next
+                AAlarmArm.Checked = nx()
+                tgrafX = Val(nx())
+                tgrafY = Val(nx())
+                batchname = nx()
+                drivecyc = nx()
+                saetemp = Val(nx())
+                saepress = Val(nx())
+                saerh = Val(nx())
+                saeauto = nx()
+                saveint = Val(nx())
+                DAQada = nx()
+                daqon = nx()
+                daqcompt = Val(nx())
+                danach = Val(nx())
+                barf = nx()
+                BarfBox.Checked = barf
+                powmaxu = nx()
+                tagline = nx()
+                pload1 = Val(nx())
+                pload2 = Val(nx())
+                prpmfact = Val(nx())
+                pgrafanach = Val(nx())
+                plm = Val(nx())
+                prpmfactdisp = Val(nx())
+                pfile = nx()
+                speedaf = Val(nx())
+                pups = nx()
+                puts = nx()
+                prf = Val(nx())
+                paf = Val(nx())
+                daqcalfile = nx()
+                jfile = nx()
+                rpm2L = nx()
+                rpm2fact = Val(nx())
+                rpm2off = Val(nx())
+                rpm2av = Val(nx())
+                rpm1fact = Val(nx())
+                gr = Val(nx())
+                Dim cc() As String = Split(reader.ReadLine, ",")
+                For i = 1 To 50
+                    ContCal(i) = Val(cc(i))
+                Next
+                inerteng = Val(nx())
+                Elect = nx()
+                EF = Val(nx())
+                Peng2 = nx()
+                comBR = Val(nx())
+                SchT = nx()
+                SchP = nx()
+                SchR = nx()
+                TuneCal = nx()
+                Tacc = nx()
+                fSource = nx()
+                For i = 1 To 4
+                    gage(i) = Val(nx())
+                Next
+                lowrpm1 = Val(nx())
+                IPAs = nx()
+                IPorts = nx()
+                EAType = Val(nx())
+                OLCode = nx()
+                IPTrx = nx()
+                IPcal = nx()
+            End Using
+        Catch ex As Exception
+            MsgBox(CalFile & " Corrupted or wrong version. Using Defaults.")
+            Defaults()
+        End Try
+    End Sub
+    Private WithEvents form2 As New form2
     Private Sub ca() Handles form2.closeAW
         closeanalogs()
 
@@ -178,7 +298,7 @@ Partial Public Class DynoMonitor
         Next
         form2.Hide()
     End Sub
-    Private WithEvents form3 As Cals
+    Private WithEvents form3 As New Cals
     Private Sub Ba() Handles form3.closeCW
         CalBut.PerformClick()
     End Sub

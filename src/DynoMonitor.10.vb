@@ -6,7 +6,7 @@ Partial Class DynoMonitor
     Private Const Bytes2Read As Integer = 255
 
     'Controller Calibrations
-    Private Sub Z10() Handles FcCals.SetCCbut
+    Private Sub Setcals() Handles FcCals.SetCCbut
         'Controller Calibrations =============================================================================
         Dim FcParam As Byte() = New Byte(100) {}
         Dim CCB As Byte() = New Byte(2) {}        '<4 Controller Calibration data, 0=Header>

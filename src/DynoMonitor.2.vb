@@ -14,10 +14,10 @@ Partial Public Class DynoMonitor
     ''' Because these are WithEvents, assigning a new instance moves any Handles-clause handlers
     ''' from the old object to the new one, and setting a field to Nothing detaches them.
     ''' </summary>
-    Private WithEvents fgage As Fgage
-    Private WithEvents daqcal As DaqCal
-    Private WithEvents daqform As DaqForm
-    Private WithEvents DrvCycle As DrvCycle
-    Private WithEvents Ftune As Ftune
-    Private WithEvents FtuneCal As FtuneCal
+    Private WithEvents fgage As New Fgage
+    Private WithEvents daqcal As New DaqCal
+    Private WithEvents daqform As New DaqForm
+    Private WithEvents DrvCycle As New DrvCycle
+    Private WithEvents Ftune As New Ftune
+    Private WithEvents FtuneCal As New FtuneCal
 End Class

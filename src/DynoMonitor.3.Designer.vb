@@ -845,21 +845,6 @@ Partial Class DynoMonitor
         btimetot = 0
 
     End Sub
-    Dim fgage As Fgage = New Fgage
-    Dim form2 As form2 = New form2
-    Dim form3 As Cals = New Cals
-    Dim daqcal As DaqCal = New DaqCal
-    Dim daqform As DaqForm = New DaqForm
-    Dim DrvCycle As DrvCycle = New DrvCycle
-    Dim fpull As FPull = New FPull
-    Dim Fbat As FBat = New FBat
-    Dim frpmfact As FRPMFact = New FRPMFact
-    Dim FcCals As FcCals = New FcCals
-    Dim Ftune As Ftune = New Ftune
-    Dim FtuneCal As FtuneCal = New FtuneCal
-    Dim FOBD As OBD = New OBD
-    Dim Fcom As Fcom = New Fcom
-    Dim FOL As FOL = New FOL
     Friend WithEvents Timer1 As New Timer
     Friend WithEvents Timer2 As New Timer
     Friend WithEvents COMport As New System.IO.Ports.SerialPort
@@ -874,7 +859,7 @@ Partial Class DynoMonitor
     Dim ppow(10) As Double
     Dim pm(10) As String
     Dim pi(10) As String
-    Dim pdat(5, 4, 1000) As Double
+    Friend pdat(5, 4, 1000) As Double
     Dim drivecmd(1000) As String
     Dim drivecmdT(1000) As Single
     Dim Fauto(2, 4000) As Double

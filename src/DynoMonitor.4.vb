@@ -420,17 +420,17 @@ Partial Public Class DynoMonitor
                 Bodo.Text = "km"
                 ' Roller surface speed from dyno rpm, truncated to one decimal. Example: 1000 rpm
                 ' on a 0.5 roller gives 94.2.
-                TBLinSpd.Text = Int((speed1d * 60 * rollerdiam * PI / 100)) / 10
+                TBLinSpd.Text = Int((speed1d * 60 * rollerdiam * Math.PI / 100)) / 10
                 ' Distance adds the revolutions in one frame period times the roller
                 ' circumference, divided by 1000.
-                km = km + (speed1d * rollerdiam * PI * timeav / 60 / 1000)
+                km = km + (speed1d * rollerdiam * Math.PI * timeav / 60 / 1000)
             Else
                 If (power / 750) > powmax Then powmax = power / 750
                 Lpow.Text = "hp"
                 Lkph.Text = "mph"
                 Bodo.Text = "miles"
-                TBLinSpd.Text = Int((0.63127 * speed1d * 60 * rollerdiam * PI / 100)) / 10
-                km = km + (0.63127 * speed1d * rollerdiam * PI * timeav / 60 / 1000)
+                TBLinSpd.Text = Int((0.63127 * speed1d * 60 * rollerdiam * Math.PI / 100)) / 10
+                km = km + (0.63127 * speed1d * rollerdiam * Math.PI * timeav / 60 / 1000)
             End If
             TBPowMax.Text = (powmax).ToString("n2")
             If fpull.Visible Then
@@ -655,7 +655,7 @@ Partial Public Class DynoMonitor
             End If
             If time - tss > tcmax Then Button10_Click(Me, EventArgs.Empty) 'end drive cycle
 
-            DrvCycle.Chart1.Series(0).Points.AddXY(time - tss, Int((Speed1 * 60 * rollerdiam * PI / 100)) / 10)
+            DrvCycle.Chart1.Series(0).Points.AddXY(time - tss, Int((Speed1 * 60 * rollerdiam * Math.PI / 100)) / 10)
             ' At most one drive-cycle command is issued per call, and only while the controller
             ' mode starts with "C". The index stops at 1000.
             If time - tss >= drivecmdT(driveInd) Then

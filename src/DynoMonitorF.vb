@@ -16,12 +16,12 @@ Partial Public Class DynoMonitor
     ' Friction measurements
     Dim TrqAvgT, Speed1AvgT As Object
     ' A few global variables that may be changed anywhere in a form
-    Private WithEvents fpull As FPull
-    Private WithEvents Fbat As FBat
+    Private WithEvents fpull As New FPull
+    Private WithEvents Fbat As New FBat
     ' these are controls that go with the fpull real time 4 line display
 
-    Private WithEvents frpmfact As FRPMFact
-    Private WithEvents FcCals As FcCals
+    Private WithEvents frpmfact As New FRPMFact
+    Private WithEvents FcCals As New FcCals
 
 #End Region
 

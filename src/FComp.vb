@@ -688,4 +688,39 @@ Public Class FComp
         End If
     End Sub
 
+    ''' <summary>
+    ''' Reads calfile as DynoMonitor's pull save writes it: five header lines, then 100 rows of RPM,
+    ''' torque, power and analog for runs 1 to 4, into pcdat slots ldindx + 1 to ldindx + 4, and
+    ''' shows those runs' peaks.
+    ''' </summary>
+    Private Sub loadpulls()
+        Dim f() As String
+        Using sr As New System.IO.StreamReader(calfile)
+            For i = 1 To 5
+                sr.ReadLine()
+            Next i
+            For r = 1 To 4
+                Tmax(ldindx + r) = 0
+                Pmax(ldindx + r) = 0
+            Next r
+            For i = 1 To 100
+                f = Split(sr.ReadLine, ",")
+                For r = 1 To 4
+                    For k = 1 To 4
+                        pcdat(ldindx + r, k, i) = Val(f((r - 1) * 4 + k - 1))
+                    Next k
+                    j = ldindx + r
+                    If pcdat(j, 2, i) > Tmax(j) Then
+                        Tmax(j) = pcdat(j, 2, i)
+                        TBM(j).Text = Tmax(j).ToString("n1") & DynoMonitor.puts
+                    End If
+                    If pcdat(j, 3, i) > Pmax(j) Then
+                        Pmax(j) = pcdat(j, 3, i)
+                        PBM(j).Text = Pmax(j).ToString("n") & DynoMonitor.pups
+                    End If
+                Next r
+            Next i
+        End Using
+    End Sub
+
 End Class

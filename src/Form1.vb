@@ -20,9 +20,9 @@ Partial Public Class DynoMonitor
  Dim obdBR As Integer
  Dim obdcom As Integer
 
-    Private WithEvents FOBD As OBD
-    Private WithEvents Fcom As Fcom
-    Private WithEvents FOL As FOL
+    Private WithEvents FOBD As New OBD
+    Private WithEvents Fcom As New Fcom
+    Private WithEvents FOL As New FOL
 
     ''' <summary>
     ''' Toggles the OBD scanner window: a second click hides it and closes the port, otherwise the
@@ -189,11 +189,11 @@ Partial Public Class DynoMonitor
         powmax = 0
     End Sub
 
-    Private Sub Form1_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Form1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         rs.FindAllControls(Me)
     End Sub
 
-    Private Sub Form1_Resize(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Form1_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         rs.ResizeAllControls(Me)
     End Sub
 End Class
