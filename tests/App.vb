@@ -17,7 +17,7 @@ Public Class App
     Public Shared Root As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", ".."))
     Public Shared Dir As String = Path.Combine(Path.GetTempPath(), "dynotest" & Process.GetCurrentProcess().Id)
     Public Shared CalFile As String = Path.Combine(Dir, "DynoCal.CSV")
-    Public Shared OnlinePort As Integer = 7600 + Process.GetCurrentProcess().Id Mod 300
+    Public Shared OnlinePort As Integer = 20000 + (Process.GetCurrentProcess().Id Mod 1000) * 10
     Public Shared Form As Global.DynoMonitor.DynoMonitor
     Shared devices As Process
 
@@ -26,24 +26,25 @@ Public Class App
         Environment.CurrentDirectory = Dir
         File.WriteAllLines(CalFile, CalLines())
         File.WriteAllText(Path.Combine(Dir, "DynoLOG.CSV"), "old log")
-        devices = Process.Start(New ProcessStartInfo("bash", String.Join(" ", Root & "/stubs/start-devices.sh", Dir,
-            "controller 1 fuel 2 emissions0 3 daq 4 obd 5 online", OnlinePort)) With {.UseShellExecute = False})
+        Dim psi As New ProcessStartInfo("bash", String.Join(" ", Root & "/stubs/start-devices.sh", Dir,
+            "controller 1 fuel 2 emissions0 3 daq 4 obd 5 online", OnlinePort)) With {.UseShellExecute = False}
+        psi.EnvironmentVariables("DEVICE_PORT_BASE") = (OnlinePort + 10000).ToString()
+        psi.EnvironmentVariables.Remove("LD_PRELOAD")
+        devices = Process.Start(psi)
         Dim t As New Stopwatch : t.Start()
         Do Until File.Exists(Path.Combine(Dir, "COM5")) Or t.ElapsedMilliseconds > 30000
             Thread.Sleep(200)
         Loop
-        Dim app As Object = Nothing
         Dim ui As New Thread(Sub()
-                                 app = Global.DynoMonitor.My.MyProject.Application
-                                 app.Run(New String() {CalFile})
+                                 Global.DynoMonitor.My.MyProject.Application.Run(New String() {CalFile})
                              End Sub)
         ui.SetApartmentState(ApartmentState.STA)
         ui.IsBackground = True
         ui.Start()
-        Do Until (app IsNot Nothing AndAlso app.MainForm IsNot Nothing AndAlso app.MainForm.IsHandleCreated) Or t.ElapsedMilliseconds > 60000
+        Do Until (Form IsNot Nothing AndAlso Form.IsHandleCreated) Or t.ElapsedMilliseconds > 60000
             Thread.Sleep(200)
+            Form = Application.OpenForms.OfType(Of Global.DynoMonitor.DynoMonitor).FirstOrDefault()
         Loop
-        Form = app.MainForm
     End Sub
 
     ''' <summary>A calibration file as savecal writes it, line by line in its order.</summary>
@@ -85,6 +86,12 @@ Public Class App
                Return Nothing
            End Function)
     End Sub
+
+    ''' <summary>Reads a file that the program still holds open (Mono keeps this process out of it).</summary>
+    Public Shared Function ReadShared(name As String) As String
+        Dim p = Process.Start(New ProcessStartInfo("cat", name) With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Return p.StandardOutput.ReadToEnd()
+    End Function
 
     ''' <summary>Starts a on the UI thread without waiting, for actions that open a dialog.</summary>
     Public Shared Function Post(a As Action) As IAsyncResult

@@ -18,6 +18,6 @@ Public Class StartTests
         Assert.Equal("old log", File.ReadAllText(Path.Combine(App.Dir, "DynoLOGBAK.CSV")))
         Dim logname As String = App.Fld(f, "SaveFile")
         Assert.Equal(Path.Combine(App.Dir, "DynoLOG.CSV"), logname)
-        Assert.StartsWith("""Brightline Instruments Dyno Controller Log Version: T1", File.ReadAllText(logname))
+        Assert.StartsWith("""Brightline Instruments Dyno Controller Log Version: T1", App.ReadShared(logname))
     End Sub
 End Class

@@ -4,7 +4,6 @@
 set -e
 cd "$(dirname "$0")/.."
 dotnet build tests/DynoMonitor.Tests.vbproj -nologo -v q
-dotnet build stubs/Devices/Devices.vbproj -nologo -v q
 mkdir -p stubs/bin && gcc -shared -fPIC -o stubs/bin/modemlines.so stubs/modemlines.c -ldl
 if [ -z "$DISPLAY" ]; then
   Xvfb :97 -screen 0 1600x1000x24 >/dev/null 2>&1 & xvfb=$!
