@@ -243,9 +243,8 @@ Partial Public Class DynoMonitor
                         'Open serial connection for fuel scale if it exists
                         comstr = "COM" + LTrim(Str(fscompt))
                         FSport.Dispose() 'abort any weird attempt already in progress
-                        ' 9600 baud. DataReceived is raised only once at least 11 bytes are
-                        ' waiting.
-                        FSport.PortName = comstr : FSport.BaudRate = 9600 : FSport.ReceivedBytesThreshold = 11
+                        ' 9600 baud.
+                        FSport.PortName = comstr : FSport.BaudRate = 9600
                         Try
                             FSport.Dispose() 'abort any weird attempt already in progress
                             FSport.Open() 'open Fuel Scale Port separate from controller port opened at formload.
@@ -260,7 +259,7 @@ Partial Public Class DynoMonitor
                             If s <> "" Then
                                 fscompt = Val(s)
                                 comstr = "COM" + LTrim(Str(fscompt))
-                                FSport.PortName = comstr : FSport.BaudRate = 9600 : FSport.ReceivedBytesThreshold = 11
+                                FSport.PortName = comstr : FSport.BaudRate = 9600
                                 FSport.Open()
                             End If
                         End Try
@@ -309,9 +308,9 @@ Partial Public Class DynoMonitor
                 'pass along daq settings and open/initialize COM port
                 Call DaqLoadCal()
                 comstr = "COM" + LTrim(Str(daqcompt))
-                ' In this single-line If, both PortName and the threshold are set only when the
-                ' port is closed. SerialPort does not allow PortName to change while it is open.
-                If DAQport.IsOpen = True Then DAQport.DiscardInBuffer() Else DAQport.PortName = comstr : DAQport.ReceivedBytesThreshold = 20
+                ' PortName is set only when the port is closed. SerialPort does not allow PortName to
+                ' change while it is open.
+                If DAQport.IsOpen = True Then DAQport.DiscardInBuffer() Else DAQport.PortName = comstr
                 If dbaud = 0 Then dbaud = 19200 'defaults to 19200 if dbaud not set in DAQ cal file
                 DAQport.BaudRate = dbaud
                 Try
@@ -324,7 +323,7 @@ Partial Public Class DynoMonitor
                     s = InputBox(comstr + " Does Not Exist." + Chr(13) + "Available Ports: " + serports, "Enter SAE/DAQ Com Port #", 1, 5, 5)
                     daqcompt = Val(s)
                     comstr = "COM" + LTrim(Str(daqcompt))
-                    DAQport.PortName = comstr : DAQport.BaudRate = dbaud : DAQport.ReceivedBytesThreshold = 20
+                    DAQport.PortName = comstr : DAQport.BaudRate = dbaud
                     ' Port 0 from the retry leaves DAQ off.
                     If daqcompt <> 0 Then DAQport.Open()
                 End Try

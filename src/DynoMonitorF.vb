@@ -298,7 +298,6 @@ Partial Public Class DynoMonitor
         ' Each byte gets 100 ms. A missing byte raises TimeoutException, which is caught below,
         ' with i left at the index being read.
         COMport.ReadTimeout = 100
-        COMport.DiscardNull = False
         COMport.Write("D")
         Try
             ' Exactly 51 bytes are stored from index 1, and index 0 is not used. ContCal must hold

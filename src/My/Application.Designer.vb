@@ -15,6 +15,7 @@ Namespace My
         <Global.System.Diagnostics.DebuggerStepThroughAttribute()> _
         Protected Overrides Sub OnCreateMainForm()
             Me.MainForm = Global.DynoMonitor.DynoMonitor
+            SerialEvents.Watch(Global.DynoMonitor.DynoMonitor.COMport, Global.DynoMonitor.DynoMonitor.FSport, Global.DynoMonitor.DynoMonitor.DAQport)
         End Sub
     End Class
 End Namespace
