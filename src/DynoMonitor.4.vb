@@ -653,8 +653,6 @@ Partial Public Class DynoMonitor
                 DrvCycle.Chart1.ChartAreas(0).AxisX.Minimum = (Int((time - tss) * 10)) / 10 - 5
                 DrvCycle.Chart1.ChartAreas(0).AxisX.Maximum = (Int((time - tss) * 10)) / 10 + 10
             End If
-            If time - tss > tcmax Then Button10_Click(Me, EventArgs.Empty) 'end drive cycle
-
             DrvCycle.Chart1.Series(0).Points.AddXY(time - tss, Int((Speed1 * 60 * rollerdiam * Math.PI / 100)) / 10)
             ' At most one drive-cycle command is issued per call, and only while the controller
             ' mode starts with "C". The index stops at 1000.
@@ -667,6 +665,7 @@ Partial Public Class DynoMonitor
             If DrvCycle.Chart1.Series(0).Points.Count > 200 Then
                 DrvCycle.Chart1.Series(0).Points.RemoveAt(0)
             End If
+            If time - tss > tcmax Then Button10_Click(Me, EventArgs.Empty) 'end drive cycle
         End If
         If batrun Then
             If bPause = False Then
@@ -681,8 +680,8 @@ Partial Public Class DynoMonitor
             hrs = Int((btimetot - btime) / 3600)
             min = Int((btimetot - btime) / 60 - 60 * hrs)
             Fbat.Ltime.Text = hrs.ToString & ":" & min.ToString & ":" & (btimetot - btime - 3600 * hrs - 60 * min).ToString("N0") & " / "
-            hrs = btimetot / 3600
-            min = btimetot / 60 - 60 * hrs
+            hrs = Int(btimetot / 3600)
+            min = Int(btimetot / 60 - 60 * hrs)
             Fbat.Ltime.Text = Fbat.Ltime.Text & hrs.ToString & ":" & min.ToString & ":" & (btimetot - 3600 * hrs - 60 * min).ToString("N0")
             If batRPML1 And Speed1 < batRPMn1 Then
                 COMout("X" & vbLf & vbCr)

@@ -68,10 +68,10 @@ Partial Public Class DynoMonitor
                             MsgBox("1000 Batch Program lines Exceeded or missing END." & Chr(13) & "Batch file truncated to 1000 lines")
                             prog(pind) = "END"
                         End If
-                        ' Only these exact spellings end loading, but the estimate below stops at
-                        ' any line whose first character is "E".
+                        ' Only these exact spellings end loading. Each is kept as END, since the
+                        ' estimate and the run stop at a line whose first character is "E".
                         If prog(pind) = "END" Or prog(pind) = "end" Or prog(pind) = "E" Or prog(pind) = "End" Then
-                            fdone = True
+                            fdone = True : prog(pind) = "END"
                         End If
                     End While
                 End Using
@@ -98,14 +98,14 @@ Partial Public Class DynoMonitor
                             t = Val(Mid(scmd, InStr(scmd, ",") + 1, Len(scmd) - 1)) 'Parse number after the comma
                             pind = pind + 1
                         Case "L"
-                            ' Each pass over an L line counts its loop down. At zero the line
-                            ' costs timeav and the estimate moves past it, otherwise it jumps back
-                            ' to the loop start.
+                            ' Each pass over an L line costs timeav and counts its loop down. At
+                            ' zero the estimate moves past it, otherwise it jumps back to the loop
+                            ' start.
                             tfcnt(cmdval) -= 1
                             If tfcnt(cmdval) = 0 Then 'Loop is done, move on
                                 pind = pind + 1 : t = timeav
                             Else
-                                pind = progloop(cmdval)  'go back to start of loop
+                                pind = progloop(cmdval) : t = timeav 'go back to start of loop
                             End If
                         Case "E"
                             fdone = True

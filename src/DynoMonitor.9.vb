@@ -32,6 +32,8 @@ Partial Public Class DynoMonitor
             DrvCycle.TextBox3.Text = DCn
             DCVmax = 0
             driveInd = 0
+            ' Commands left from an earlier, longer cycle are cleared.
+            ReDim drivecmd(1000), drivecmdT(1000)
             If File.Exists(drvfile) Then
                 Dim executer As String
                 Using sr As StreamReader = New StreamReader(drvfile)
@@ -48,9 +50,10 @@ Partial Public Class DynoMonitor
                         s = Mid(s, (InStr(s, ",")) + 1, Len(s) - 1)
                         If InStr(s, ",") Then
                             dv = Mid(s, 1, InStr(s, ","))
-                            ' The command is the third field, cut at the first comma, space,
-                            ' apostrophe or tab, so "HOLD 'note" is stored as "HOLD".
-                            executer = Mid(s, (InStr(s, ",")) + 1, Len(s) - 1)
+                            ' The command is the third field without its leading spaces, cut at
+                            ' the first comma, space, apostrophe or tab, so " HOLD 'note" is
+                            ' stored as "HOLD".
+                            executer = LTrim(Mid(s, (InStr(s, ",")) + 1, Len(s) - 1))
                             If InStr(executer, ",") Then executer = Mid(executer, 1, InStr(executer, ",") - 1)
                             If InStr(executer, " ") Then executer = Mid(executer, 1, InStr(executer, " ") - 1)
                             If InStr(executer, "'") Then executer = Mid(executer, 1, InStr(executer, "'") - 1)
