@@ -38,7 +38,7 @@ Partial Public Class DynoMonitor
             emiss = False
         Else
             EMISport.Dispose()
-            emistr = "com" + LTrim(Str(EmisCompt))
+            emistr = "COM" + LTrim(Str(EmisCompt))
             EMISport.PortName = emistr
             ' Analyser type 1 runs at 9600 baud and all other types at 19200. reademiss parses
             ' type 0 as binary frames and type 1 as text, so both places must agree on the type
@@ -55,7 +55,7 @@ Partial Public Class DynoMonitor
                 EMISport.Open()
             Catch ex As Exception
                 ' When the open fails, the user is shown every port in use plus the available
-                ' ports. The offered default is the text after "com", so "com3" offers "3".
+                ' ports. The offered default is the text after "COM", so "COM3" offers "3".
                 serports = ""
                 For Each s As String In My.Computer.Ports.SerialPortNames
                     serports = serports + s + ", "
@@ -163,7 +163,7 @@ Partial Public Class DynoMonitor
                         ehc = Val(Mid(VT, 14, 5))
                         eco2 = Val(Mid(VT, 9, 5))
                         enox = Val(Mid(VT, 29, 5))
-                        eafr = Val(Mid(VT, 34, 5))
+                        elam = Val(Mid(VT, 34, 5))
                         Lo2.Text = "O2:" + Str(eo2)
                         Lco2.Text = "CO2:" + Str(eco2)
                         Lco.Text = "CO:" + Str(eco)

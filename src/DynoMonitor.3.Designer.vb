@@ -79,7 +79,7 @@ Partial Class DynoMonitor
         OBDBytes(6) = 1
 
 
-        OBDStr(7) = "0F" 'air temp
+        OBDStr(7) = "0E" 'ignition timing
         OBDBytes(7) = 1
 
 
@@ -911,7 +911,7 @@ Partial Class DynoMonitor
     Dim OBDHex(20) As String
     Dim OBDCB(20) As CheckBox
     Dim OBDTB(20) As TextBox
-    Dim OBDat(20) As Single
+    Dim OBDat(40) As Single
     Dim testb(100) As Integer
     Dim combaud(20) As Integer
     Dim ReadBuf(255) As Byte

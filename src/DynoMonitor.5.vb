@@ -6,7 +6,7 @@ Partial Public Class DynoMonitor
 
     Private Sub obdprocess()
 
-        If OBDport.BytesToRead >= 0 Then
+        If OBDport.BytesToRead > 0 Then
             FOBD.L1.Text = "DATA RECIEVED"
             OBDRecs = OBDport.ReadExisting()
             OBDRecs = OBDRecs.Replace(vbCr, "").Replace(vbLf, "")

@@ -216,7 +216,7 @@ Partial Public Class DynoMonitor
             writer.WriteLine("Frict Factor RPM2," & Str(dfrictfact2))
             writer.WriteLine("Roller Diam RPM2," & Str(ddiam2))
             writer.WriteLine("Inertia RPM2," & Str(dinert2))
-            writer.WriteLine("Dataloging File," & dsavefile)
+            writer.WriteLine("Dataloging File," & SaveFile)
             writer.WriteLine("X Graf1," & Str(dtemp2))
             writer.WriteLine("Y Graf1," & Str(dtemp1))
             writer.WriteLine("X Graf2," & Str(dtemp4))
