@@ -215,8 +215,8 @@ Partial Public Class DynoMonitor
                 End If
                 sendcmd = "M0"
                 If fpull.RBRoad.Checked = True Then
-                    ' Road mode sends "R" followed by load1 without the leading space.
-                    sendcmd = "R" + Mid(Str(pload1), 2, Len(Str(pload1) - 1))
+                    ' Road mode sends "R" followed by the road factor without the leading space.
+                    sendcmd = "R" + Mid(Str(pload), 2, Len(Str(pload) - 1))
 
                 End If
 
@@ -388,6 +388,7 @@ Partial Public Class DynoMonitor
                                 pload1 = pload1 * 1.25
                                 fpull.TBLoad1.Text = pload1.ToString("N2")
                                 pload2 = pload2 * 1.25
+                                fpull.tbLoad2.Text = pload2.ToString("N2")
                             End If
                         ElseIf pt2 - pt1 > 20 Then
                             If plm = 1 Then
@@ -402,6 +403,7 @@ Partial Public Class DynoMonitor
                                 pload1 = pload1 * 0.8
                                 fpull.TBLoad1.Text = pload1.ToString("N2")
                                 pload2 = pload2 * 0.8
+                                fpull.tbLoad2.Text = pload2.ToString("N2")
                             End If
 
 

@@ -188,7 +188,7 @@ Partial Public Class DynoMonitor
         Dim savefd As New SaveFileDialog()
         Dim result As DialogResult
         With savefd
-            .FileName = SaveFile
+            .FileName = pfile
             .DefaultExt = "CSV"
             .Filter = "CSV|*.csv"
             .Title = "File to SAVE pulls to"
