@@ -20,6 +20,7 @@ Public Class App
     Public Shared OnlinePort As Integer = 20000 + (Process.GetCurrentProcess().Id Mod 1000) * 10
     Public Shared Form As Global.DynoMonitor.DynoMonitor
     Shared devices As Process
+    Shared uiThread As Thread
 
     Public Sub New()
         Directory.CreateDirectory(Dir)
@@ -35,16 +36,15 @@ Public Class App
         Do Until File.Exists(Path.Combine(Dir, "COM5")) Or t.ElapsedMilliseconds > 30000
             Thread.Sleep(200)
         Loop
-        Dim ui As New Thread(Sub()
-                                 Global.DynoMonitor.My.MyProject.Application.Run(New String() {CalFile})
-                             End Sub)
-        ui.SetApartmentState(ApartmentState.STA)
-        ui.IsBackground = True
-        ui.Start()
+        uiThread = New Thread(Sub() Global.DynoMonitor.My.MyProject.Application.Run(New String() {CalFile}))
+        uiThread.SetApartmentState(ApartmentState.STA)
+        uiThread.IsBackground = True
+        uiThread.Start()
         Do Until (Form IsNot Nothing AndAlso Form.IsHandleCreated) Or t.ElapsedMilliseconds > 60000
             Thread.Sleep(200)
             Form = Application.OpenForms.OfType(Of Global.DynoMonitor.DynoMonitor).FirstOrDefault()
         Loop
+        If Form Is Nothing Then Throw New Exception("the program did not start")
     End Sub
 
     ''' <summary>A calibration file as savecal writes it, line by line in its order.</summary>
@@ -134,7 +134,7 @@ Public Class App
     Public Shared Sub Answer(Optional text As String = Nothing, Optional button As String = Nothing)
         Dim dlg As Form = Nothing
         Dim t As New Stopwatch : t.Start()
-        Do While dlg Is Nothing And t.ElapsedMilliseconds < 15000
+        Do While dlg Is Nothing And t.ElapsedMilliseconds < 30000
             Thread.Sleep(100)
             dlg = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(x) x.Visible AndAlso x.GetType().Assembly IsNot GetType(Global.DynoMonitor.DynoMonitor).Assembly)
         Loop
@@ -159,6 +159,8 @@ Public Class App
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Try
+            Form.BeginInvoke(New Action(Sub() Application.ExitThread()))
+            uiThread.Join(20000)
             Process.Start("pkill", "-f " & Dir).WaitForExit()
         Catch
         End Try
