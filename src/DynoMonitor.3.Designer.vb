@@ -814,8 +814,6 @@ Partial Class DynoMonitor
         AddHandler fpull.PBSpeedTarg.Paint, AddressOf Me.PbSpeedTarg_Paint
 
 
-        AddHandler Timer1.Tick, AddressOf Timer1_Tick
-        AddHandler Timer2.Tick, AddressOf Timer2_Tick
         AddHandler CBForce.CheckedChanged, AddressOf Fake
         serenab = True
         altxt = "ALARM"

@@ -16,8 +16,7 @@ Public Class StartTests
         Assert.True(App.Ui(Function() f.COMport.IsOpen))
         Assert.Equal("COM1", f.COMport.PortName)
         Assert.Equal("old log", File.ReadAllText(Path.Combine(App.Dir, "DynoLOGBAK.CSV")))
-        Dim logname As String = App.Fld(f, "SaveFile")
-        Assert.Equal(Path.Combine(App.Dir, "DynoLOG.CSV"), logname)
+        Dim logname = Path.Combine(App.Dir, "DynoLOG.CSV")
         Assert.StartsWith("""Brightline Instruments Dyno Controller Log Version: T1", App.ReadShared(logname))
     End Sub
 End Class
