@@ -117,6 +117,9 @@ Partial Public Class DynoMonitor
             If client.Connected Then
                 BytesRead = client.GetStream.EndRead(ar)
             End If
+        Catch ex As ObjectDisposedException
+            ' Under Mono the read cut short by going offline ends before Connected turns False.
+            Exit Sub
         Catch ex As Exception
 
             MsgBox("Got Error: " & ex.ToString)
@@ -161,8 +164,10 @@ Partial Public Class DynoMonitor
                         UserChoice &= vbCr & Str(i).Trim & ": " & UserPick(i)
                     Next
                     ' The input box blocks this callback, so no new read starts until the user
-                    ' answers.
-                    Dim UsersAnswer As String = InputBox("Select Which Dyno you'd like to use. 0 to Exit" & UserChoice & vbCr, "DYNO SELECTION", "1")
+                    ' answers. It runs on the UI thread once the form has one: Mono's X11 forms crash
+                    ' when shown from this thread.
+                    Dim ask = Function() InputBox("Select Which Dyno you'd like to use. 0 to Exit" & UserChoice & vbCr, "DYNO SELECTION", "1")
+                    Dim UsersAnswer As String = If(Me.InvokeRequired, Me.Invoke(ask), ask())
                     If UsersAnswer <> "" Then
                         ' 0, non-numeric or out-of-range answers send nothing.
                         If (Val(UsersAnswer) <> 0) And (Val(UsersAnswer) < UserPick.Length) Then
@@ -197,6 +202,7 @@ Partial Public Class DynoMonitor
             If client.Connected Then
                 client.GetStream.BeginRead(ReadBuf, 0, Bytes2Read, AddressOf DoRead, Nothing)
             End If
+        Catch ex As ObjectDisposedException
         Catch ex As Exception
             MsgBox("Got Error: " & ex.ToString)
         End Try

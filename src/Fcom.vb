@@ -10,7 +10,7 @@ Public Class Fcom
     ''' Cancelling the close keeps this form alive so the main program can show it again and still
     ''' receive its events.
     ''' </summary>
-    Private Sub X(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.Closing
+    Private Sub X(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         Me.Hide()
         e.Cancel = True
     End Sub
