@@ -14,7 +14,7 @@ End Class
 Public Class App
     Implements IDisposable
 
-    Public Shared Root As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", ".."))
+    Public Shared Root As String = Path.GetFullPath(Path.Combine(Path.GetDirectoryName(GetType(App).Assembly.Location), "..", "..", "..", ".."))
     Public Shared Dir As String = Path.Combine(Path.GetTempPath(), "dynotest" & Process.GetCurrentProcess().Id)
     Public Shared CalFile As String = Path.Combine(Dir, "DynoCal.CSV")
     Public Shared OnlinePort As Integer = 20000 + (Process.GetCurrentProcess().Id Mod 1000) * 10
@@ -138,7 +138,7 @@ Public Class App
             Thread.Sleep(100)
             dlg = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(x) x.Visible AndAlso x.GetType().Assembly IsNot GetType(Global.DynoMonitor.DynoMonitor).Assembly)
         Loop
-        Assert.True(dlg IsNot Nothing, "no dialog came up")
+        Assert.True(dlg IsNot Nothing, "no dialog came up; open: " & String.Join(", ", Application.OpenForms.Cast(Of Form).Select(Function(x) x.Name & If(x.Visible, "+", "-"))))
         Dim r = dlg.BeginInvoke(New Action(Sub()
                                                Dim all As New List(Of Control)
                                                Dim walk As Action(Of Control) = Sub(c)

@@ -225,8 +225,12 @@ Public Class PullTests
     End Sub
 
     ' Windows shown just now are drawn before their picture is taken, as the user sees them.
+    ''' <summary>Puts the window on screen and lets it paint: the pictures copy it from the screen, which under Mono fails past its edge.</summary>
     Shared Sub Drawn(w As Func(Of Form))
-        App.Ui(Sub() w().Refresh())
+        App.Ui(Sub()
+                   w().Location = Point.Empty
+                   w().Refresh()
+               End Sub)
         Thread.Sleep(500)
     End Sub
 

@@ -80,7 +80,8 @@ Public Class ToolTests
             Assert.Equal({"Tune Boss Version, 1", "Title,Boost map"}, l.Take(2))
             Assert.Equal("Actual,1500,3000,4500,6000", l(5))
             Assert.StartsWith("50,", l(6))
-            Assert.Equal(act, Val(l(6).Split(","c)(1)), 1)
+            ' The cell goes on accumulating live readings between the read and the export.
+            Assert.InRange(Val(l(6).Split(","c)(1)), act - 0.2, act + 0.2)
             Assert.Equal({"", "Correction,1500,3000,4500,6000"}, l.Skip(8).Take(2))
             App.Ui(Sub() t.ButClose.PerformClick())
             Assert.False(App.Ui(Function() t.Visible))

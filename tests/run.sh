@@ -12,4 +12,4 @@ if [ -z "$DISPLAY" ]; then
 fi
 MONO_IOMAP=all LD_PRELOAD=$PWD/stubs/bin/modemlines.so \
   mono ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe \
-  tests/bin/Debug/net48/DynoMonitor.Tests.dll -parallel none "$@"
+  tests/bin/Debug/net48/DynoMonitor.Tests.dll -parallel none -noappdomain "$@"
