@@ -27,11 +27,7 @@ Public Class App
         Environment.CurrentDirectory = Dir
         File.WriteAllLines(CalFile, CalLines())
         File.WriteAllText(Path.Combine(Dir, "DynoLOG.CSV"), "old log")
-        Dim psi As New ProcessStartInfo("bash", String.Join(" ", Root & "/stubs/start-devices.sh", Dir,
-            "controller 1 fuel 2 emissions0 3 daq 4 obd 5 online", OnlinePort)) With {.UseShellExecute = False}
-        psi.EnvironmentVariables("DEVICE_PORT_BASE") = (OnlinePort + 10000).ToString()
-        psi.EnvironmentVariables.Remove("LD_PRELOAD")
-        devices = Process.Start(psi)
+        devices = StartDevices(Dir, "controller 1 fuel 2 emissions0 3 daq 4 obd 5 online " & OnlinePort, OnlinePort + 10000)
         Dim t As New Stopwatch : t.Start()
         Do Until File.Exists(Path.Combine(Dir, "COM5")) Or t.ElapsedMilliseconds > 30000
             Thread.Sleep(200)
@@ -46,6 +42,14 @@ Public Class App
         Loop
         If Form Is Nothing Then Throw New Exception("the program did not start")
     End Sub
+
+    ''' <summary>Starts stand-ins (start-devices.sh arguments) in dir, on TCP ports from base up.</summary>
+    Public Shared Function StartDevices(dir As String, args As String, base As Integer) As Process
+        Dim psi As New ProcessStartInfo("bash", Root & "/stubs/start-devices.sh " & dir & " " & args) With {.UseShellExecute = False}
+        psi.EnvironmentVariables("DEVICE_PORT_BASE") = base.ToString()
+        psi.EnvironmentVariables.Remove("LD_PRELOAD")
+        Return Process.Start(psi)
+    End Function
 
     ''' <summary>A calibration file as savecal writes it, line by line in its order.</summary>
     Public Shared Function CalLines() As List(Of String)
@@ -87,10 +91,17 @@ Public Class App
            End Function)
     End Sub
 
+    ''' <summary>Runs a command and returns what it printed.</summary>
+    Public Shared Function Sh(cmd As String, ParamArray args() As String) As String
+        Dim p = Process.Start(New ProcessStartInfo(cmd, String.Join(" ", args)) With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Dim o = p.StandardOutput.ReadToEnd()
+        p.WaitForExit()
+        Return o
+    End Function
+
     ''' <summary>Reads a file that the program still holds open (Mono keeps this process out of it).</summary>
     Public Shared Function ReadShared(name As String) As String
-        Dim p = Process.Start(New ProcessStartInfo("cat", name) With {.UseShellExecute = False, .RedirectStandardOutput = True})
-        Return p.StandardOutput.ReadToEnd()
+        Return Sh("cat", name)
     End Function
 
     ''' <summary>Starts a on the UI thread without waiting, for actions that open a dialog.</summary>

@@ -51,10 +51,7 @@ Public Class DeviceTests
 
     ''' <summary>Starts stand-ins (start-devices.sh arguments) on ports of this test's own.</summary>
     Shared Function StartDevices(args As String) As Process
-        Dim psi As New ProcessStartInfo("bash", App.Root & "/stubs/start-devices.sh " & App.Dir & " " & args) With {.UseShellExecute = False}
-        psi.EnvironmentVariables("DEVICE_PORT_BASE") = (App.OnlinePort + 10100).ToString()
-        psi.EnvironmentVariables.Remove("LD_PRELOAD")
-        Return Process.Start(psi)
+        Return App.StartDevices(App.Dir, args, App.OnlinePort + 10100)
     End Function
 
     Shared Sub EmissionsOn(port As Integer, type As Integer)

@@ -39,15 +39,13 @@ Public Class MainTests
         Return Double.Parse(text, Globalization.NumberStyles.Any)
     End Function
 
-    Private Shared Function Arr(name As String) As Double()
-        Return App.Fld(App.Form, name)
+    ''' <summary>The time of the newest point of the speed trace.</summary>
+    Private Shared Function LastX(f As Global.DynoMonitor.DynoMonitor) As Double
+        Return App.Fld(f.Chart2.Series(2).Points.Last(), "X")
     End Function
 
-    Private Shared Function Sh(cmd As String, args As String) As String
-        Dim p = Process.Start(New ProcessStartInfo(cmd, args) With {.UseShellExecute = False, .RedirectStandardOutput = True})
-        Dim o = p.StandardOutput.ReadToEnd()
-        p.WaitForExit()
-        Return o
+    Private Shared Function Arr(name As String) As Double()
+        Return App.Fld(App.Form, name)
     End Function
 
     ' Answers the dialog a press opened and waits until the press is done.
@@ -83,8 +81,8 @@ Public Class MainTests
     <Fact>
     Public Sub LiveFramesReachReadoutsGaugesAndCharts()
         Dim f = App.Form
-        Dim n0 As Integer = App.Ui(Function() f.Chart2.Series(2).Points.Count)
-        Assert.True(App.WaitFor(Function() f.Chart2.Series(2).Points.Count >= n0 + 5, 10), "no frames reach the charts")
+        Dim t0 As Double = App.Ui(Function() LastX(f))
+        Assert.True(App.WaitFor(Function() LastX(f) >= t0 + 1, 10), "no frames reach the charts")
         Dim s() As String = App.Ui(Function() New String() {f.TextBox1.Text, f.TBG1.Text, f.TextBox4.Text, f.TextBox7.Text, f.TextBox8.Text,
             f.TBG3.Text, f.TBG2.Text, f.TextBox9.Text, f.Label11.Text, f.TBana1.Text, f.Lana1.Text,
             App.Fld(f.Chart2.Series(2).Points.Last(), "Y").ToString(), App.Fld(f.Chart4.Series(0).Points.Last(), "X").ToString()})
@@ -203,9 +201,9 @@ Public Class MainTests
 
             ' Frames stop on "v"; Resume (Button2) starts them again.
             StopFrames()
-            Dim n As Integer = App.Ui(Function() f.Chart2.Series(2).Points.Count)
+            Dim n As Double = App.Ui(Function() LastX(f))
             Thread.Sleep(1000)
-            Assert.Equal(n, App.Ui(Function() f.Chart2.Series(2).Points.Count))
+            Assert.Equal(n, App.Ui(Function() LastX(f)))
         Finally
             ResumeFrames()
             BackToManualZero()
@@ -251,7 +249,7 @@ Public Class MainTests
     Private Shared Function Window(name As String, before As String()) As String
         Dim w As String = Nothing
         SpinWait.SpinUntil(Function()
-                               w = Sh("xdotool", "search --name ""^" & name & "$""").Split({vbLf}, StringSplitOptions.RemoveEmptyEntries).Except(before).FirstOrDefault()
+                               w = App.Sh("xdotool", "search --name ""^" & name & "$""").Split({vbLf}, StringSplitOptions.RemoveEmptyEntries).Except(before).FirstOrDefault()
                                If w Is Nothing Then Thread.Sleep(300)
                                Return w IsNot Nothing
                            End Function, 60000)
@@ -266,10 +264,7 @@ Public Class MainTests
         Directory.CreateDirectory(d)
         Dim cal = Path.Combine(d, "DynoCal.CSV"), log = Path.Combine(d, "DynoLOG.CSV"), log2 = Path.Combine(d, "NewLog.CSV")
         File.WriteAllLines(cal, App.CalLines())
-        Dim psi As New ProcessStartInfo("bash", App.Root & "/stubs/start-devices.sh " & d & " controller 1") With {.UseShellExecute = False}
-        psi.EnvironmentVariables("DEVICE_PORT_BASE") = (App.OnlinePort + 10006).ToString()
-        psi.EnvironmentVariables.Remove("LD_PRELOAD")
-        Dim devs = Process.Start(psi)
+        Dim devs = App.StartDevices(d, "controller 1", App.OnlinePort + 10006)
         Dim prog As Process = Nothing
         Dim complete = Sub(file As String)
                            Dim text = IO.File.ReadAllText(file)
@@ -281,22 +276,22 @@ Public Class MainTests
                        End Sub
         Try
             Assert.True(SpinWait.SpinUntil(Function() File.Exists(Path.Combine(d, "COM1")), 30000), "no controller")
-            Dim before = Sh("xdotool", "search --name .").Split({vbLf}, StringSplitOptions.RemoveEmptyEntries)
+            Dim before = App.Sh("xdotool", "search --name .").Split({vbLf}, StringSplitOptions.RemoveEmptyEntries)
             Dim ps As New ProcessStartInfo("mono", """" & Path.Combine(App.Root, "src/bin/Debug/net48/DynoMonitor.exe") & """ """ & cal & """") With {.UseShellExecute = False, .WorkingDirectory = d}
             ps.EnvironmentVariables("MONO_IOMAP") = "all"
             ps.EnvironmentVariables("LD_PRELOAD") = App.Root & "/stubs/bin/modemlines.so"
             prog = Process.Start(ps)
             ' Moved away from the tests' own window, so that clicks reach this one.
-            Sh("xdotool", "windowmove " & Window("DynoMon-5", before) & " 500 290")
+            App.Sh("xdotool", "windowmove " & Window("DynoMon-5", before) & " 500 290")
             Assert.True(SpinWait.SpinUntil(Function() File.Exists(log) AndAlso App.ReadShared(log).Split(vbLf).Length > 6, 30000), "nothing logged")
-            Sh("xdotool", "mousemove --window " & Window("Log File", before) & " 10 10 click 1")
+            App.Sh("xdotool", "mousemove --window " & Window("Log File", before) & " 10 10 click 1")
             Window("Log File to SAVE to", before)
             Thread.Sleep(500)
-            Sh("xdotool", "key ctrl+a type """ & log2 & """")
-            Sh("xdotool", "key Return")
+            App.Sh("xdotool", "key ctrl+a type """ & log2 & """")
+            App.Sh("xdotool", "key Return")
             Assert.True(SpinWait.SpinUntil(Function() File.Exists(log2) AndAlso App.ReadShared(log2).Split(vbLf).Length > 6, 30000), "nothing in the new log")
             complete(log)
-            Sh("xdotool", "mousemove --window " & Window("Exit", before) & " 10 10 click 1")
+            App.Sh("xdotool", "mousemove --window " & Window("Exit", before) & " 10 10 click 1")
             Assert.True(prog.WaitForExit(30000), "the program did not end")
             complete(log2)
             Assert.Equal(App.CalLines(), File.ReadAllLines(Path.Combine(d, "DynoCalBAK.CSV")))
@@ -306,7 +301,7 @@ Public Class MainTests
             Assert.Equal(same(App.CalLines()), same(c))             ' every value as it was loaded
         Finally
             If prog IsNot Nothing AndAlso Not prog.HasExited Then prog.Kill()
-            Sh("kill", devs.Id.ToString())
+            App.Sh("kill", devs.Id.ToString())
             devs.WaitForExit(10000)
         End Try
     End Sub

@@ -344,14 +344,6 @@ Public Class ToolTests
         End Try
     End Sub
 
-    ''' <summary>Runs a command and returns what it printed.</summary>
-    Shared Function Sh(cmd As String, ParamArray args() As String) As String
-        Dim p = Process.Start(New ProcessStartInfo(cmd, String.Join(" ", args)) With {.UseShellExecute = False, .RedirectStandardOutput = True})
-        Dim o = p.StandardOutput.ReadToEnd()
-        p.WaitForExit()
-        Return o.Trim()
-    End Function
-
     ''' <summary>Polls cond (off the UI thread) until it holds.</summary>
     Shared Function Waited(cond As Func(Of Boolean), seconds As Double) As Boolean
         Dim t As New Stopwatch : t.Start()
@@ -368,10 +360,7 @@ Public Class ToolTests
         Directory.CreateDirectory(d)
         File.WriteAllLines(cal, App.CalLines())
         File.WriteAllText(Path.Combine(d, "PickLOG.CSV"), "older log")
-        Dim psi As New ProcessStartInfo("bash", App.Root & "/stubs/start-devices.sh " & d & " controller 1") With {.UseShellExecute = False}
-        psi.EnvironmentVariables("DEVICE_PORT_BASE") = (App.OnlinePort + 10007).ToString()
-        psi.EnvironmentVariables.Remove("LD_PRELOAD")
-        Dim dev = Process.Start(psi), prog As Process = Nothing
+        Dim dev = App.StartDevices(d, "controller 1", App.OnlinePort + 10007), prog As Process = Nothing
         Try
             Assert.True(Waited(Function() File.Exists(Path.Combine(d, "COM1")), 30))
             Dim run As New ProcessStartInfo("bash", "-c ""exec mono " & App.Root & "/src/bin/Debug/net48/DynoMonitor.exe chose >/dev/null 2>&1""") With {
@@ -381,12 +370,12 @@ Public Class ToolTests
             prog = Process.Start(run)
             Dim w = ""
             Assert.True(Waited(Function()
-                                  w = Sh("xdotool", "search", "--name", """Load Calibration File""")
+                                  w = App.Sh("xdotool", "search", "--name", """Load Calibration File""").Trim()
                                   Return w <> ""
                               End Function, 60), "no file dialog")
-            Sh("xdotool", "windowfocus", "--sync", w.Split(ChrW(10))(0))
-            Sh("xdotool", "type", cal)
-            Sh("xdotool", "key", "Return")
+            App.Sh("xdotool", "windowfocus", "--sync", w.Split(ChrW(10))(0))
+            App.Sh("xdotool", "type", cal)
+            App.Sh("xdotool", "key", "Return")
             Dim bak = Path.Combine(d, "PickLOGBAK.CSV")
             Assert.True(Waited(Function() File.Exists(bak) AndAlso App.ReadShared(Path.Combine(d, "PickLOG.CSV")).Contains("""1:Oil"""), 30),
                         "the picked calibration's log was not opened")
@@ -394,7 +383,7 @@ Public Class ToolTests
             Assert.StartsWith("""Brightline Instruments Dyno Controller Log Version: T1", App.ReadShared(Path.Combine(d, "PickLOG.CSV")))
         Finally
             If prog IsNot Nothing AndAlso Not prog.HasExited Then prog.Kill()
-            Sh("kill", dev.Id.ToString())
+            App.Sh("kill", dev.Id.ToString())
         End Try
     End Sub
 End Class
