@@ -138,7 +138,8 @@ Partial Public Class DynoMonitor
             RXtxt = Mid(RXtxt, InStr(RXtxt, " ") + 1, Len(RXtxt) - 1)
             analog(3) = analog(3) * anafilt(3) + (1 - anafilt(3)) * (Val(Mid(RXtxt, 1, InStr(RXtxt, " "))) * 5 / 1023 * anafact(3) + anaofs(3))
             RXtxt = Mid(RXtxt, InStr(RXtxt, " ") + 1, Len(RXtxt) - 1)
-            analog(4) = analog(4) * anafilt(4) + (1 - anafilt(4)) * (Val(RXtxt) * 5 / 1023 * anafact(4) + anaofs(4))
+            ' Analog 4 ends at the next space, where the SAE fields follow, or at the frame's end.
+            analog(4) = analog(4) * anafilt(4) + (1 - anafilt(4)) * (Val(Mid(RXtxt, 1, InStr(RXtxt & " ", " "))) * 5 / 1023 * anafact(4) + anaofs(4))
             ' The SAE fields are read only when more than 4 characters remain.
             If saeauto = True And Len(RXtxt) > 4 Then
                 'read SAE values if on board

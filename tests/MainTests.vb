@@ -413,6 +413,31 @@ Public Class MainTests
     End Sub
 
     <Fact>
+    Public Sub SaeFieldsFollowAnalog4InTheFrame()
+        Dim f = App.Form
+        Dim names = {"saeauto", "saepress", "saetemp", "saerh", "SchT", "SchP", "SchR"}
+        Dim keep As Object() = App.Ui(Function() names.Select(Function(n) App.Fld(f, n)).ToArray())
+        StopFrames()
+        Try
+            ' No analog channel stands in for the SAE readings (AutoTemp and the like are A1 to A3).
+            App.Ui(Sub()
+                       App.SetFld(f, "saeauto", True)
+                       App.SetFld(f, "SchT", "") : App.SetFld(f, "SchP", "") : App.SetFld(f, "SchR", "")
+                   End Sub)
+            Feed("Z3000 3000 100 0 CM 0 0 0 0 0 0 512 895 25 50 ")
+            Assert.Equal(512 * 5 / 1023 * 5, App.Ui(Function() Global.DynoMonitor.DefineGlobals.analog(4)), 3)  ' factor 5
+            Assert.Equal({99.5, 25.0, 50.0}, App.Ui(Function() New Double() {App.Fld(f, "saepress"), App.Fld(f, "saetemp"), App.Fld(f, "saerh")}))
+        Finally
+            App.Ui(Sub()
+                       For i = 0 To names.Length - 1
+                           App.SetFld(f, names(i), keep(i))
+                       Next
+                   End Sub)
+            ResumeFrames()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub ArmedAnalogAlarmStopsTheControllerAndNamesTheChannel()
         Dim f = App.Form
         Dim max1 As Double = Arr("anamax")(1)
