@@ -14,8 +14,9 @@ Namespace My
 
         <Global.System.Diagnostics.DebuggerStepThroughAttribute()> _
         Protected Overrides Sub OnCreateMainForm()
-            Me.MainForm = Global.DynoMonitor.DynoMonitor
-            SerialEvents.Watch(Global.DynoMonitor.DynoMonitor.COMport, Global.DynoMonitor.DynoMonitor.FSport, Global.DynoMonitor.DynoMonitor.DAQport)
+            Dim main = Global.DynoMonitor.DynoMonitor
+            Me.MainForm = main
+            SerialEvents.Watch(main.COMport, main.FSport, main.DAQport)
         End Sub
     End Class
 End Namespace
