@@ -449,21 +449,6 @@ Partial Public Class DynoMonitor
                         pdat(prun, 4, pc) = Int(100 * analog(fpull.ListBox1.SelectedIndex)) / 100
 
                     End If
-                    fpull.Chart1.Series(prun * 2 - 2).Points.AddXY(speed2, power * punitt / (speed2 * 2 * Math.PI / 60))
-                    fpull.Chart1.Series(prun * 2 - 1).Points.AddXY(speed2, power / punit)
-
-                    pc = pc + 1 '
-                    If pc > 100 Then pc = 100
-                    pdat(prun, 1, pc) = Int(10 * speed2) / 10
-                    pdat(prun, 2, pc) = Int(100 * power * punitt / (speed2 * 2 * Math.PI / 60)) / 100
-                    pdat(prun, 3, pc) = Int(10 * power / punit) / 10
-                    If fpull.ListBox1.SelectedIndex > 0 Then
-
-                        fpull.Chart2.Series(prun - 1).Points.AddXY(speed2, analog(fpull.ListBox1.SelectedIndex))
-                        fpull.Chart2.Series(prun - 1).Name = analabel(fpull.ListBox1.SelectedIndex) + Str(prun)
-                        pdat(prun, 4, pc) = Int(100 * analog(fpull.ListBox1.SelectedIndex)) / 100
-
-                    End If
 
 
                 Else
@@ -481,21 +466,6 @@ Partial Public Class DynoMonitor
                         pdat(prun, 4, pc) = Int(100 * analog(fpull.ListBox1.SelectedIndex)) / 100
                     End If
 
-
-                    fpull.Chart1.Series(prun * 2 - 2).Points.AddXY(Speed1 * prpmfact, torque * punitt / prpmfact)
-                    fpull.Chart1.Series(prun * 2 - 1).Points.AddXY(Speed1 * prpmfact, power / punit)
-                    pc = pc + 1 '
-                    If pc > 100 Then pc = 100
-                    pdat(prun, 1, pc) = Int(10 * Speed1 * prpmfact) / 10
-                    pdat(prun, 2, pc) = Int(100 * torque * punitt / prpmfact) / 100
-                    pdat(prun, 3, pc) = Int(10 * power / punit) / 10
-                    If fpull.ListBox1.SelectedIndex > 0 Then
-
-                        fpull.Chart2.Series(prun - 1).Points.AddXY(Speed1 * prpmfact, analog(fpull.ListBox1.SelectedIndex))
-                        fpull.Chart2.Series(prun - 1).Name = analabel(fpull.ListBox1.SelectedIndex) + Str(prun)
-                        pdat(prun, 4, pc) = Int(100 * analog(fpull.ListBox1.SelectedIndex)) / 100
-
-                    End If
 
                 End If
             End If

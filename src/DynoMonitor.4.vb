@@ -231,6 +231,9 @@ Partial Public Class DynoMonitor
             gf(6) = throttle / 1000
             gf(7) = power / (tgrafX * tgrafY * 6.28 / 60)
             gf(8) = (Int(Val(TBLinSpd.Text))) / (tgrafX * Math.PI * diam * 60 / 1000)
+            For i = 1 To 4
+                gf(8 + i) = (analog(i) - anamin(i)) / (anamax(i) - anamin(i))
+            Next
 
             'assign units to gtexts.()
             If powmaxu = True Then gtext(8) = "kph" Else gtext(8) = "mph"

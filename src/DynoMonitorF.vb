@@ -394,9 +394,9 @@ Partial Public Class DynoMonitor
         Dim Lcal, cf As Double
         ' A zero raw torque would divide by zero, so nothing is changed in that case.
         If TorqueRaw <> 0 Then
-            ' The ratio is truncated to a whole number. For example, a target of 200 over raw 45
-            ' gives 4, and with a factor of 250 the new factor is 1000.
-            Lcal = Int(Val(FcCals.TBTargNm.Text) / TorqueRaw)
+            ' The factor scales by the ratio and is written as a whole number. For example, a
+            ' target of 200 over raw 45 gives 4.44, and with a factor of 250 the new factor is 1111.
+            Lcal = Val(FcCals.TBTargNm.Text) / TorqueRaw
             cf = Lcal * Val(FcCals.TextBox23.Text)
             ' The factor field holds at most 9999.
             If cf > 9999 Then

@@ -193,6 +193,17 @@ Partial Public Class DynoMonitor
         rs.FindAllControls(Me)
     End Sub
 
+    ' Under Mono, Panel2's children are stacked once as the form is shown, each below the one
+    ' before; the empty auto-size labels (Lemin, SCF) have no width, so their X windows stay
+    ' unmapped and cannot be stacked, and the chain starts again at each of them, which left the
+    ' history chart over TARE, Anotate and the tag line. Raising each child, last first, once the
+    ' form is shown puts them back in the designer's order (the .NET Framework has it already).
+    Private Sub Form1_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
+        For Each c In Panel2.Controls.Cast(Of Control).Reverse.ToList
+            c.BringToFront()
+        Next
+    End Sub
+
     Private Sub Form1_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         rs.ResizeAllControls(Me)
     End Sub

@@ -14,6 +14,20 @@ Public Class Ftune
 #End Region
 
   Private Sub ButClose_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButClose.Click
+    ' With no tune file named yet, ask where to save one; cancelled, nothing is written.
+    If DefineGlobals.TuneCal = "" Then
+      Dim FileDialog1 As New SaveFileDialog
+      With FileDialog1
+        .DefaultExt = "CSV"
+        .Filter = "CSV|*.CSV"
+        .Title = "Save Tune Configuration File"
+        If .ShowDialog() = DialogResult.OK Then DefineGlobals.TuneCal = .FileName
+      End With
+      If DefineGlobals.TuneCal = "" Then
+        RaiseEvent closeTune()
+        Exit Sub
+      End If
+    End If
     Using sw As New System.IO.StreamWriter(DefineGlobals.TuneCal)
       ' The loader reads these lines in this exact order with no key lookup, so the order must
       ' match the reader.
@@ -27,7 +41,7 @@ Public Class Ftune
       sw.WriteLine("Z Channel," & zch)
       ' Str always writes "." as the decimal point, which matches Val when the file is read back.
       sw.WriteLine("Accumulation Factor," & Str(avfact))
-      sw.WriteLine("Accumulate?," & Str(accum))
+      sw.WriteLine("Accumulate?," & Str(CBAccum.Checked))
       sw.WriteLine("Table X Cols," & Str(xn))
       sw.WriteLine("Table Y Rows," & Str(yn))
 
@@ -64,7 +78,7 @@ Public Class Ftune
         Next
         sw.WriteLine()
       Next j
-      sw.WriteLine("Fuel," & Str(fuel))
+      sw.WriteLine("Fuel," & Str(CBFuel.Checked))
       ' The loader stops after the Fuel line, so these lines are never read.
       sw.WriteLine("Spare,0")
       sw.WriteLine("Spare,0")
@@ -333,8 +347,8 @@ Public Class Ftune
       For j = 2 To yn - 1
         If y >= (yb(j) + yb(j - 1)) / 2 And y < (yb(j) + yb(j + 1)) / 2 Then yind = j
       Next j
-      'accumulate values for ACTUAL table and keep count
-      t(2, xind, yind) = t(2, xind, yind) * avfact + (1 - avfact) * z
+      'accumulate values for ACTUAL table while Accumulate is ticked
+      If CBAccum.Checked Then t(2, xind, yind) = t(2, xind, yind) * avfact + (1 - avfact) * z
       If CBFuel.Checked = False Then
         ' In AFR mode this is measured minus target, e.g. 13.6 - 14.7 = -1.1.
         t(3, xind, yind) = t(2, xind, yind) - t(1, xind, yind)

@@ -18,21 +18,26 @@ Public Class CalibrationTests
         IO.File.WriteAllText(file, "old calibration")
         IO.File.WriteAllText(bak, "older calibration")
         Dim want = App.CalLines()
-        IO.File.WriteAllLines(other, want.Select(Function(x) If(x = "Inertia, 2", "Inertia, 7.5", x)))
+        IO.File.WriteAllLines(other, want.Select(Function(x) If(x = "Inertia, 2", "Inertia, 7.5", If(x = "RPM1 Fact, 1", "RPM1 Fact, 2", x))))
         App.Ui(Sub() F.CalBut.PerformClick())
         Try
             Assert.Equal({"2", "Engine", "Test dyno"}, Texts(Function() {Cal.TBInert.Text, Cal.TBR2L.Text, Cal.TBTagLineInput.Text}))
             App.Ui(Sub()
                        Cal.TBInert.Text = "3.5" : Cal.TBR2L.Text = "Probe" : Cal.TBTagLineInput.Text = "Applied tag"
+                       Cal.TBDynoType.Text = "Engine"
                        Cal.ButAnaClose.PerformClick()
                    End Sub)
             Assert.False(App.Ui(Function() Cal.Visible))
             Assert.Equal(3.5, App.Fld(F, "inert"))
-            Assert.Equal("Probe", App.Ui(Function() F.Lrpm2.Text))
+            Assert.Equal({"Probe", "Engine"}, Texts(Function() {F.Lrpm2.Text, F.TBDynoType.Text}))
             Assert.True(App.WaitFor(Function() F.LTagline.Text = "Applied tag"))
 
-            ' Save over a file: it gets the calibration, its old content goes to ...BAK.CSV.
-            App.Ui(Sub() F.CalBut.PerformClick())
+            ' Save over a file: it gets the calibration as the window shows it, its old content goes
+            ' to ...BAK.CSV.
+            App.Ui(Sub()
+                       F.CalBut.PerformClick()
+                       Cal.TBDTMax.Text = "250"
+                   End Sub)
             App.Post(Sub() Cal.bsave.PerformClick())
             Dim replace = Tasks.Task.Run(Function() Said("OK", "MessageBoxForm"))
             App.Answer(file)
@@ -40,12 +45,12 @@ Public Class CalibrationTests
             Assert.True(App.WaitFor(Function() IO.File.ReadAllText(bak) = "old calibration"))
             Dim lines = IO.File.ReadAllLines(file)
             Assert.Equal(want.Skip(1).Select(Function(x) Split(x, ",")(0)).ToArray(), lines.Skip(1).Select(Function(x) Split(x, ",")(0)).ToArray())
-            Assert.Equal({"Inertia, 3.5", "TagLine,Applied tag"}, {lines(14), lines(want.IndexOf("TagLine,Test dyno"))})
+            Assert.Equal({"Inertia, 3.5", "TagLine,Applied tag", "DynoMaxTrq, 250"}, {lines(14), lines(want.IndexOf("TagLine,Test dyno")), lines(5)})
 
             ' Load: the window shows the file chosen.
             App.Post(Sub() Cal.Button1.PerformClick())
             App.Answer(other)
-            Assert.True(App.WaitFor(Function() Cal.TBInert.Text = "7.5" And Cal.TBTagLineInput.Text = "Test dyno"))
+            Assert.True(App.WaitFor(Function() Cal.TBInert.Text = "7.5" And Cal.TBTagLineInput.Text = "Test dyno" And Cal.TBRPM1Fact.Text = "2"))
         Finally
             App.Ui(Sub()
                        Cal.Hide()
@@ -330,15 +335,16 @@ Public Class CalibrationTests
             Assert.Equal(" 21", App.Ui(Function() CC.TextBox24.Text))
             Assert.Equal(ContCal(), IO.File.ReadAllBytes(eeprom))
 
-            ' Set Cal: the factor grows by the whole ratio of the target to the raw torque shown.
+            ' Set Cal: the factor scales by the ratio of the target to the raw torque shown, not
+            ' by its whole part.
             Assert.True(App.WaitFor(Function() App.Fld(F, "TorqueRaw") > 1))
-            Dim ratio As Integer = App.Ui(Function()
+            Dim factor As Double = App.Ui(Function()
                                               CC.TBTargNm.Text = "10"
-                                              Dim raw As Single = App.Fld(F, "TorqueRaw")
+                                              Dim raw As Double = App.Fld(F, "TorqueRaw")
                                               CC.ButSetCal.PerformClick()
-                                              Return Int(CDbl(10) / raw)
+                                              Return Int(10 / raw * 1000)
                                           End Function)
-            Assert.Equal(Str(ratio * 1000), App.Ui(Function() CC.TextBox23.Text))
+            Assert.Equal(Str(factor), App.Ui(Function() CC.TextBox23.Text))
             Assert.True(App.WaitFor(Function() App.Fld(F, "TorqueRaw") > 5), "the controller did not take the new torque factor")
             App.Ui(Sub() CC.ButExit.PerformClick())
             Assert.False(App.Ui(Function() CC.Visible))
@@ -456,6 +462,8 @@ Public Class CalibrationTests
             Assert.False(App.Ui(Function() g.Visible))
             Assert.Equal("Oil", App.Ui(Function() F.LG4.Text))
             Assert.True(App.WaitFor(Function() F.TBG4.Text = Analog(1).ToString("n3")))
+            ' Its needle stands on the analog chart's scale, between the lower and upper alarms.
+            Assert.True(App.WaitFor(Function() Math.Abs(CType(App.Fld(F, "gf"), Single())(9) - Analog(1) / 5000) < 0.0001))
         Finally
             App.Ui(Sub()
                        If Not g.Visible Then App.Run(F.PBG4, "OnClick", EventArgs.Empty)

@@ -83,13 +83,18 @@ Public Class ToolTests
             ' The cell goes on accumulating live readings between the read and the export.
             Assert.InRange(Val(l(6).Split(","c)(1)), act - 0.2, act + 0.2)
             Assert.Equal({"", "Correction,1500,3000,4500,6000"}, l.Skip(8).Take(2))
-            App.Ui(Sub() t.ButClose.PerformClick())
+            ' Close saves the two boxes as they are shown.
+            App.Ui(Sub()
+                       t.CBAccum.Checked = False : t.CBFuel.Checked = True
+                       t.ButClose.PerformClick()
+                   End Sub)
             Assert.False(App.Ui(Function() t.Visible))
             Dim s = File.ReadAllLines(cfg)
             Assert.Contains("Title,Boost map", s)
             Assert.Contains("Z Channel,A2", s)
             Assert.Contains("Table X Cols, 4", s)
             Assert.Contains("X Bins,1500,3000,4500,6000", s)
+            Assert.Equal({"Accumulate?,False", "Fuel,True"}, {s(9), s(s.Length - 6)})
             ' Opened again, the form shows the saved table without asking.
             App.Ui(Sub() f.BuTune.PerformClick())
             Assert.True(App.Ui(Function() t.Visible AndAlso t.Ltit.Text = "Boost map" AndAlso t.Table1.ColumnCount = 4))
@@ -146,6 +151,11 @@ Public Class ToolTests
                    End Sub)
             Feed(2000, 70, 13.23)
             Assert.Equal(13.23, tt(2, 2, 3), 6)
+            ' Unticked, Accumulate leaves the cell as it is.
+            App.Ui(Sub() t.CBAccum.Checked = False)
+            Feed(2000, 70, 15)
+            App.Ui(Sub() t.CBAccum.Checked = True)
+            Assert.Equal(13.23, tt(2, 2, 3), 6)
             ' In fuel mode the correction is measured / target; a zero target keeps the old one.
             App.Ui(Sub() t.CBFuel.Checked = True)
             Feed(2000, 70, 13.23)
@@ -161,6 +171,41 @@ Public Class ToolTests
             Assert.Equal(12.5, tt(1, 5, 4))
             Assert.Equal(12.5, App.Ui(Function() CDbl(t.Table1(4, 3).Value)))
             Assert.Equal(0.0, tt(3, 2, 3))
+        Finally
+            App.Ui(Sub()
+                       If t.Visible Then f.BuTune.PerformClick()
+                       G.TFirst = was(0) : G.TuneCal = was(1)
+                   End Sub)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub TuneWithNoFileNamedAsksWhereToSaveOnClose()
+        Dim cfg = Path.Combine(App.Dir, "TuneFirst.CSV")
+        Dim t = Tune()
+        Dim was = App.Ui(Function() New Object() {G.TFirst, G.TuneCal})
+        Try
+            ' A fresh calibration names no tune file; with the open dialog cancelled the defaults come up.
+            App.Ui(Sub()
+                       G.TFirst = True : G.TuneCal = ""
+                   End Sub)
+            App.Post(Sub() f.BuTune.PerformClick())
+            App.Answer(Nothing, "Cancel")
+            App.Answer()
+            Assert.True(App.WaitFor(Function() t.Visible AndAlso t.Ltit.Text = "Tune Assist"))
+            ' Close asks where to save; cancelled, nothing is written and the window still closes.
+            App.Post(Sub() t.ButClose.PerformClick())
+            App.Answer(Nothing, "Cancel")
+            Assert.True(App.WaitFor(Function() Not t.Visible And G.TuneCal = ""))
+            App.Post(Sub() f.BuTune.PerformClick())
+            App.Answer()
+            Assert.True(App.WaitFor(Function() t.Visible))
+            App.Post(Sub() t.ButClose.PerformClick())
+            App.Answer(cfg)
+            Assert.True(App.WaitFor(Function() Not t.Visible And File.Exists(cfg)))
+            ' TUNE again reads the file saved.
+            App.Ui(Sub() f.BuTune.PerformClick())
+            Assert.True(App.Ui(Function() t.Visible AndAlso G.TuneCal = cfg AndAlso t.Ltit.Text = "Tune Assist"))
         Finally
             App.Ui(Sub()
                        If t.Visible Then f.BuTune.PerformClick()

@@ -73,6 +73,8 @@ Public Class Dyno
         ' Idle governor near 800 rpm, friction rising with speed, fuel cut above 7000 rpm.
         Dim te As Double = Thr / 1000 * tmax + Math.Max(0, Math.Min(40, 0.2 * (800 - Rpm))) - (4 + 0.002 * Rpm)
         If Rpm > 7000 Then te = Math.Min(te, 0)
+        ' E-STOP cuts the ignition too: until Reset only friction acts, and the shaft coasts to rest.
+        If Alarm = 1 Then te = -(4 + 0.002 * Rpm)
         Dim ta As Double = AbsTorque()
         Select Case ModeLetter
             Case "M" : LoadCmd = SetPoint / 10
@@ -141,9 +143,9 @@ Public Class Dyno
         Select Case c
             Case "M"c, "R"c, "T"c, "S"c, "P"c
                 Letter = c : Arg = ""
-            Case "X"c ' stop: alarm, throttle closed
+            Case "X"c ' stop: alarm, throttle closed, ignition off
                 Alarm = 1 : ThrCmd = 0
-            Case "x"c
+            Case "x"c ' reset: the engine runs again
                 Alarm = 0
             Case "Z"c
                 Tare = AbsTorque() + CellDrift
