@@ -284,6 +284,21 @@ Public Class MainTests
             ' Moved away from the tests' own window, so that clicks reach this one.
             App.Sh("xdotool", "windowmove " & Window("DynoMon-5", before) & " 500 290")
             Assert.True(SpinWait.SpinUntil(Function() File.Exists(log) AndAlso App.ReadShared(log).Split(vbLf).Length > 6, 30000), "nothing logged")
+            ' TARE and Anotate take a click where they show, over the history chart: the tare zeroes the
+            ' idle torque (the stand-in's load cell reads about 1.7 Nm), the note lands in the log.
+            Dim torque = Function()
+                             Dim rows = App.ReadShared(log).Split({vbCrLf}, StringSplitOptions.RemoveEmptyEntries)
+                             Return Val(rows(rows.Length - 2).Split(","c)(3))
+                         End Function
+            Assert.True(torque() > 1, "no torque before the tare")
+            App.Sh("xdotool", "mousemove --window " & Window("TARE", before) & " 10 10 click 1")
+            Assert.True(SpinWait.SpinUntil(Function() Math.Abs(torque()) < 0.5, 30000), "TARE did not take the click")
+            App.Sh("xdotool", "mousemove --window " & Window("Anotate", before) & " 10 10 click 1")
+            Window("Enter Annotation: ", before)
+            Thread.Sleep(500)
+            App.Sh("xdotool", "type ""clicked note""")
+            App.Sh("xdotool", "key Return")
+            Assert.True(SpinWait.SpinUntil(Function() App.ReadShared(log).Contains("clicked note"), 30000), "Anotate did not take the click")
             App.Sh("xdotool", "mousemove --window " & Window("Log File", before) & " 10 10 click 1")
             Window("Log File to SAVE to", before)
             Thread.Sleep(500)
