@@ -16,7 +16,7 @@ Namespace My
         Protected Overrides Sub OnCreateMainForm()
             Dim main = Global.DynoMonitor.DynoMonitor
             Me.MainForm = main
-            SerialEvents.Watch(main.COMport, main.FSport, main.DAQport)
+            SerialEvents.Watch(main, main.COMport, main.FSport, main.DAQport)
         End Sub
     End Class
 End Namespace
