@@ -71,10 +71,11 @@ Public Class Dyno
     Sub StepPhysics(ByVal dt As Double)
         Dim tmax As Double = Math.Max(0, 160 * (1 - ((Rpm - 4000) / 5000) ^ 2))
         ' Idle governor near 800 rpm, friction rising with speed, fuel cut above 7000 rpm.
-        Dim te As Double = Thr / 1000 * tmax + Math.Max(0, Math.Min(40, 0.2 * (800 - Rpm))) - (4 + 0.002 * Rpm)
+        Dim friction As Double = 4 + 0.002 * Rpm
+        Dim te As Double = Thr / 1000 * tmax + Math.Max(0, Math.Min(40, 0.2 * (800 - Rpm))) - friction
         If Rpm > 7000 Then te = Math.Min(te, 0)
         ' E-STOP cuts the ignition too: until Reset only friction acts, and the shaft coasts to rest.
-        If Alarm = 1 Then te = -(4 + 0.002 * Rpm)
+        If Alarm = 1 Then te = -friction
         Dim ta As Double = AbsTorque()
         Select Case ModeLetter
             Case "M" : LoadCmd = SetPoint / 10
