@@ -39,9 +39,9 @@ Partial Class DynoMonitor
         ' ContCal(3) = 1000 - 768 = 232. Each value must be 0-65535, or assigning it to a Byte
         ' throws.
         ContCal(3) = (Val(FcCals.TextBox23.Text) - 256 * ContCal(4)) 'Main Loop Period (Must be in Milliseconds (to avoid overflow)
-        ' Keeps the upper five bits of the existing flags byte and adds the typed value in the low
-        ' three bits. That value must be 0-7, or it carries into the kept bits.
-        ContCal(7) = Int(ContCal(7) / 8) * 8 + Val(FcCals.TextBox17.Text) 'Flags
+        ' Keeps the upper five bits of the existing flags byte and puts the low three bits of the
+        ' typed value in the low three bits.
+        ContCal(7) = Int(ContCal(7) / 8) * 8 + (Val(FcCals.TextBox17.Text) And 7) 'Flags
         Dim tmp As Integer
         Dim tmp1 As Integer
         tmp1 = Val(FcCals.TextBox19.Text)

@@ -50,6 +50,7 @@ Partial Public Class DynoMonitor
                 fpull.TBStart.Text = Int(prpm1)
                 fpull.TBStop.Text = Int(prpm2)
                 'inizializzo analogiche nella lista selezionabile
+                fpull.ListBox1.Items.Clear()
                 fpull.ListBox1.Items.Add("NONE")
                 For i = 1 To 4
                     fpull.ListBox1.Items.Add(analabel(i))

@@ -74,8 +74,12 @@ Partial Public Class DynoMonitor
                     EmisCompt = Val(cpstr)
                     emistr = "COM" + LTrim(Str(EmisCompt))
                     EMISport.PortName = emistr
-                    If Not EMISport.IsOpen Then EMISport.Open()
-                    EMISport.DiscardInBuffer()
+                    Try
+                        If Not EMISport.IsOpen Then EMISport.Open()
+                        EMISport.DiscardInBuffer()
+                    Catch
+                        MsgBox(emistr + " could not be opened.")
+                    End Try
                 End If
             End Try
             ' emiss is set only once the port is actually open. efirst makes the next data row
@@ -348,15 +352,15 @@ Partial Public Class DynoMonitor
                 WriteLine(4, "Contoso Dyno Controller Log" + " Version: " + ver + "    Opened: " + Now())
                 Write(4, "Time (s)", "RPM1", "RPM2", "Torque Raw (Nm)", "Total Torque (Nm)", "Power (W)", "Load", "Throttle",
                       "1:" + analabel(1), "2:" + analabel(2), "3:" + analabel(3), "4:" + analabel(4), "Fuel (g)", "BSFC")
+                If emiss Then
+                    Write(4, "O2", "CO2", "CO", "HC", "NOx", "AFR", "Smoke%", "K")
+                End If
                 If daqon Then
                     For i = 1 To danach
                         If danaon(i) Then
                             Write(4, danalabel(i))
                         End If
                     Next
-                End If
-                If emiss Then
-                    Write(4, "O2", "CO2", "CO", "HC", "NOx", "AFR", "Smoke%", "K")
                 End If
                 WriteLine(4, "")
                 FileClose(4)
@@ -383,7 +387,7 @@ Partial Public Class DynoMonitor
                         If efirst Then
                             WriteLine(4, "O2", "CO2", "CO", "HC", "NOx", "AFR", "Smoke%", "K")
                         Else
-                            WriteLine(4, eo2, eco2, eco, ehc, enox, elam, ann)
+                            WriteLine(4, eo2, eco2, eco, ehc, enox, elam, esmok1, esmok2, ann)
                             ann = ""
                         End If
                     End If
@@ -394,7 +398,7 @@ Partial Public Class DynoMonitor
                         If efirst Then
                             Write(4, "O2", "CO2", "CO", "HC", "NOx", "AFR", "Smoke%", "K")
                         Else
-                            Write(4, eo2, eco2, eco, ehc, enox, elam)
+                            Write(4, eo2, eco2, eco, ehc, enox, elam, esmok1, esmok2)
                         End If
                     End If
                     ' While daqfirst is set, the DAQ columns carry channel names instead of

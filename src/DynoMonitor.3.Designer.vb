@@ -475,7 +475,7 @@ Partial Class DynoMonitor
         lcd(32) = daqcal.dl32
         acb(32) = daqcal.cb32
         ta(33) = daqcal.ta33
-        tbd(33) = daqcal.tb23
+        tbd(33) = daqcal.tb33
         tf(33) = daqcal.tf33
         tz(33) = daqcal.tz33
         ts(33) = daqcal.ts33
@@ -580,7 +580,8 @@ Partial Class DynoMonitor
 
                             Dim objAlphaPattern As New System.Text.RegularExpressions.Regex("[^0-9]")
 
-                            tempstr = objAlphaPattern.Replace(tempstr, String.Empty)
+                            ' Only the digits after the last "COM" are the port number.
+                            tempstr = objAlphaPattern.Replace(Mid(tempstr, InStrRev(tempstr, "COM")), String.Empty)
                             compt = Val(tempstr)
                             tempstr2 = tempstr2 & tempstr & ", "
                         End If
@@ -596,10 +597,10 @@ Partial Class DynoMonitor
                 Case "o", "O"
                     cpstr = ""
 
-                    client = New TcpClient(IPAs, IPorts)     'connects to the port number
-                    client.GetStream.BeginRead(ReadBuf, 0, Bytes2Read, AddressOf DoRead, Nothing)
-
                     Try
+                        client = New TcpClient(IPAs, IPorts)     'connects to the port number
+                        client.GetStream.BeginRead(ReadBuf, 0, Bytes2Read, AddressOf DoRead, Nothing)
+
                         Dim sw As New System.IO.StreamWriter(client.GetStream)
                         sw.Write("/CONNECT|DM")
                         sw.Flush()
@@ -619,7 +620,11 @@ Partial Class DynoMonitor
                         If cpstr <> "" Then comBR = Val(cpstr)
                         COMport.BaudRate = comBR
                         If compt <> 0 Then
-                            COMport.Open()
+                            Try
+                                COMport.Open()
+                            Catch
+                                MsgBox(comstr & " could not be opened.")
+                            End Try
                         End If
                     Else
                         End
@@ -629,11 +634,12 @@ Partial Class DynoMonitor
 
         End Try
 
-        SaveFile = UCase(CalFile)
+        ' The folder is blanked out, so "CAL" and "." are looked for in the file name alone.
+        SaveFile = Space(Len(CalFile) - Len(System.IO.Path.GetFileName(CalFile))) & UCase(System.IO.Path.GetFileName(CalFile))
         If InStr(SaveFile, "CAL") Then
             SaveFile = Mid(CalFile, 1, InStr(SaveFile, "CAL") - 1) & "LOG" & Mid(CalFile, InStr(SaveFile, "CAL") + 3, Len(CalFile))
         ElseIf InStr(SaveFile, ".") Then
-            SaveFile = Mid(CalFile, 1, InStr(CalFile, ".") - 1) & "LOG.CSV"
+            SaveFile = Mid(CalFile, 1, InStr(SaveFile, ".") - 1) & "LOG.CSV"
         Else
             SaveFile = CalFile & "LOG.CSV"
         End If
@@ -644,7 +650,7 @@ Partial Class DynoMonitor
             filedir = fi.DirectoryName
             Dim fname As String = fi.Name
             tempstr = fname
-            If InStr(SaveFile, ".") Then
+            If InStr(tempstr, ".") Then
                 tempstr = Mid(tempstr, 1, InStr(tempstr, ".") - 1) & "BAK.CSV"
 
             Else

@@ -562,16 +562,16 @@ Partial Public Class DynoMonitor
                 Chart3.ChartAreas(0).AxisX.Maximum = Int(time + 0.8)
                 tctr += timeav
                 ' Chart3 series 0-3 are trimmed together with Chart2, keyed on Chart2 series 0, so
-                ' each drops one point per frame past 600.
+                ' each drops one point per frame past 600; a series of an unused channel is empty.
                 If Chart2.Series(0).Points.Count > 600 Then
                     Chart2.Series(0).Points.RemoveAt(0)
                     Chart2.Series(1).Points.RemoveAt(0)
                     Chart2.Series(2).Points.RemoveAt(0)
                     Chart2.Series(3).Points.RemoveAt(0)
-                    Chart3.Series(0).Points.RemoveAt(0)
-                    Chart3.Series(1).Points.RemoveAt(0)
-                    Chart3.Series(2).Points.RemoveAt(0)
-                    Chart3.Series(3).Points.RemoveAt(0)
+                    If Chart3.Series(0).Points.Count > 0 Then Chart3.Series(0).Points.RemoveAt(0)
+                    If Chart3.Series(1).Points.Count > 0 Then Chart3.Series(1).Points.RemoveAt(0)
+                    If Chart3.Series(2).Points.Count > 0 Then Chart3.Series(2).Points.RemoveAt(0)
+                    If Chart3.Series(3).Points.Count > 0 Then Chart3.Series(3).Points.RemoveAt(0)
                 End If
                 If Chart3.Series(4).Points.Count > 600 Then
                     Chart3.Series(4).Points.RemoveAt(0)
@@ -761,7 +761,7 @@ Partial Public Class DynoMonitor
                 dwell = 0
                 ' A line like "S1500,10" gives cmdval 1500 and dwell 10, since Val stops at the
                 ' comma.
-                If Len(prog(pind)) > 2 Then cmdval = Val(Mid(prog(pind), 2, Len(prog(pind)) - 1))
+                If Len(prog(pind)) > 1 Then cmdval = Val(Mid(prog(pind), 2, Len(prog(pind)) - 1))
                 If InStr(prog(pind), ",") > 0 Then dwell = Val(Mid(prog(pind), InStr(prog(pind), ",") + 1, Len(prog(pind)) - 1))
                 disptime = False
                 Select Case Mid(prog(pind), 1, 1)
@@ -800,10 +800,11 @@ Partial Public Class DynoMonitor
                         Bstart = Bstart + timeav
                     Case "L" 'Loop~
                         ' The count must be preset above 0. The L line runs N times and jumps back
-                        ' N-1 of them.
+                        ' N-1 of them; when done, the count (its dwell field) is set again for the
+                        ' next pass of an outer loop.
                         proglcnt(cmdval) = proglcnt(cmdval) - 1
                         If proglcnt(cmdval) = 0 Then
-                            pind += 1
+                            pind += 1 : proglcnt(cmdval) = dwell
                         Else
                             pind = progloop(cmdval)
                         End If

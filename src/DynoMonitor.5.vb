@@ -65,8 +65,8 @@ Partial Public Class DynoMonitor
                                     Case "0E" : OBDTB(i).Text = OBDat(os) / 2 - 64
                                     Case "10" : OBDTB(i).Text = OBDat(os) / 100
                                     Case "11" : OBDTB(i).Text = OBDat(os) / 255
-                                    Case "14" : OBDTB(i).Text = Int(OBDat(os) / 255) / 200
-                                    Case "15" : OBDTB(i).Text = Int(OBDat(os) / 255) / 200
+                                    Case "14" : OBDTB(i).Text = Int(OBDat(os) / 256) / 200
+                                    Case "15" : OBDTB(i).Text = Int(OBDat(os) / 256) / 200
                                     Case Else : Console.WriteLine("Blown Comand: " + OBDHex(os))
                                 End Select
                                 ann += OBDTB(i).Text + ", "

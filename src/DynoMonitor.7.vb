@@ -83,8 +83,8 @@ Partial Public Class DynoMonitor
                 While Not fdone
                     cmdval = 0
                     ' cmdval is the number from the second character on, e.g. loop number 2 for
-                    ' "L2,5". Lines of two characters or fewer keep 0.
-                    If Len(prog(pind)) > 2 Then cmdval = Val(Mid(prog(pind), 2, Len(prog(pind)) - 1))
+                    ' "L2,5". Lines of one character keep 0.
+                    If Len(prog(pind)) > 1 Then cmdval = Val(Mid(prog(pind), 2, Len(prog(pind)) - 1))
                     t = timeav
                     ' A line costs the number after its first comma, or timeav when it has no
                     ' comma.
@@ -99,11 +99,11 @@ Partial Public Class DynoMonitor
                             pind = pind + 1
                         Case "L"
                             ' Each pass over an L line costs timeav and counts its loop down. At
-                            ' zero the estimate moves past it, otherwise it jumps back to the loop
-                            ' start.
+                            ' zero the estimate moves past it and restores the count for the next
+                            ' pass of an outer loop, otherwise it jumps back to the loop start.
                             tfcnt(cmdval) -= 1
                             If tfcnt(cmdval) = 0 Then 'Loop is done, move on
-                                pind = pind + 1 : t = timeav
+                                pind = pind + 1 : t = timeav : tfcnt(cmdval) = proglcnt(cmdval)
                             Else
                                 pind = progloop(cmdval) : t = timeav 'go back to start of loop
                             End If
@@ -260,7 +260,11 @@ Partial Public Class DynoMonitor
                                 fscompt = Val(s)
                                 comstr = "COM" + LTrim(Str(fscompt))
                                 FSport.PortName = comstr : FSport.BaudRate = 9600
-                                FSport.Open()
+                                Try
+                                    FSport.Open()
+                                Catch
+                                    MsgBox(comstr + " could not be opened.")
+                                End Try
                             End If
                         End Try
                         ' FSon is set only when a port actually opened.
@@ -309,7 +313,9 @@ Partial Public Class DynoMonitor
                 Call DaqLoadCal()
                 comstr = "COM" + LTrim(Str(daqcompt))
                 ' PortName is set only when the port is closed. SerialPort does not allow PortName to
-                ' change while it is open.
+                ' change while it is open, so a port left open by turning DAQ off is closed first
+                ' when another port is chosen.
+                If DAQport.IsOpen = True And DAQport.PortName <> comstr Then DAQport.Close()
                 If DAQport.IsOpen = True Then DAQport.DiscardInBuffer() Else DAQport.PortName = comstr
                 If dbaud = 0 Then dbaud = 19200 'defaults to 19200 if dbaud not set in DAQ cal file
                 DAQport.BaudRate = dbaud
@@ -325,7 +331,11 @@ Partial Public Class DynoMonitor
                     comstr = "COM" + LTrim(Str(daqcompt))
                     DAQport.PortName = comstr : DAQport.BaudRate = dbaud
                     ' Port 0 from the retry leaves DAQ off.
-                    If daqcompt <> 0 Then DAQport.Open()
+                    Try
+                        If daqcompt <> 0 Then DAQport.Open()
+                    Catch
+                        MsgBox(comstr + " could not be opened.")
+                    End Try
                 End Try
                 If DAQport.IsOpen Then
                     DAQport.DiscardInBuffer() : daqon = True : daqfirst = True : DAQopen = True

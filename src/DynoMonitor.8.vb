@@ -392,7 +392,7 @@ Partial Public Class DynoMonitor
         danaon(17) = True
 
         daqhead = "RPM1, RPM2, TC1 (C), TC2 (C), TH1 (C), TH2 (C), VD1, VD2, Load Cell, MaxV, MinV, A1, A2, A3, %RH, P (bar), T(c)"
-        danach = 16
+        danach = 17
 
     End Sub
 

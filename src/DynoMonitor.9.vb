@@ -169,9 +169,10 @@ Partial Public Class DynoMonitor
                     Dim ask = Function() InputBox("Select Which Dyno you'd like to use. 0 to Exit" & UserChoice & vbCr, "DYNO SELECTION", "1")
                     Dim UsersAnswer As String = If(Me.InvokeRequired, Me.Invoke(ask), ask())
                     If UsersAnswer <> "" Then
-                        ' 0, non-numeric or out-of-range answers send nothing.
-                        If (Val(UsersAnswer) <> 0) And (Val(UsersAnswer) < UserPick.Length) Then
-                            SendMessage("/SELECT|" & UserPick(Val(UsersAnswer)))
+                        ' 0, negative, non-numeric or out-of-range answers send nothing; a fraction
+                        ' counts as the choice it rounds to.
+                        If (Math.Round(Val(UsersAnswer)) >= 1) And (Math.Round(Val(UsersAnswer)) < UserPick.Length) Then
+                            SendMessage("/SELECT|" & UserPick(Math.Round(Val(UsersAnswer))))
                         End If
                     End If
                     If FOL.InvokeRequired Then
@@ -187,12 +188,12 @@ Partial Public Class DynoMonitor
                     UserList = RXtxt.Split("Z")
                     For i2 As Integer = 1 To NA
                         RXtxt = "Z" & UserList(i2)
-                        ' Only a record with exactly 11 spaces (12 fields) is displayed. Invoke is
-                        ' synchronous, so Display reads RXtxt while it still holds this record.
+                        ' Only a record with exactly 11 spaces (12 fields) is displayed; any other
+                        ' fragment is passed over, and the one read below takes the next block.
+                        ' Invoke is synchronous, so Display reads RXtxt while it still holds this
+                        ' record.
                         If RXtxt.Split(" ").Length - 1 = 11 Then
                             Me.Invoke(New MethodInvoker(AddressOf Display))
-                        Else
-                            client.GetStream.BeginRead(ReadBuf, 0, Bytes2Read, AddressOf DoRead, Nothing)
                         End If
                     Next i2
             End Select
@@ -324,13 +325,18 @@ Partial Public Class DynoMonitor
 
                 ' On failure the user is asked for a port number, and the retry falls back to 9600
                 ' baud.
-                compt = InputBox(COM & " is unacessable." & Chr(13) & "Available Ports: " & compts, "Enter Dyno Controller Com Port #", 1, 5, 5)
+                compt = Val(InputBox(COM & " is unacessable." & Chr(13) & "Available Ports: " & compts, "Enter Dyno Controller Com Port #", 1, 5, 5))
                 COM = "COM" & LTrim(Str(compt))
                 COMport.PortName = COM
                 COMport.BaudRate = 9600
                 COMport.ReadBufferSize = 64
-                ' A port number of 0 leaves the port closed.
-                If compt Then COMport.Open()
+                ' A port number of 0 (also Cancel or text) leaves the port closed, as does a
+                ' port that does not open either.
+                Try
+                    If compt Then COMport.Open()
+                Catch
+                    MsgBox(COM & " could not be opened.")
+                End Try
             End Try
             ' Drops bytes received before this open.
             If COMport.IsOpen Then COMport.DiscardInBuffer()
@@ -376,6 +382,7 @@ Partial Public Class DynoMonitor
                 screenBMP.Save(jfile, Imaging.ImageFormat.Jpeg)
             End If
         End With
+        PrntDiag.Dispose() : g.Dispose() : screenBMP.Dispose()
     End Sub
     Private Sub Z2() Handles FPull.Ex
         ' Relays FPull's Ex event to the pull button's click handler.

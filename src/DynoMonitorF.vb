@@ -238,8 +238,13 @@ Partial Public Class DynoMonitor
         Dim dfile As String = InputBox("Enter Filename for Screen Shot", "", "C:\Contoso\DM5.JPG")
         ' An empty entry, including Cancel, saves nothing.
         If dfile <> "" Then
-            bm.Save(dfile, System.Drawing.Imaging.ImageFormat.Jpeg)
+            Try
+                bm.Save(dfile, System.Drawing.Imaging.ImageFormat.Jpeg)
+            Catch ex As Exception
+                MsgBox("Could not save " & dfile & ": " & ex.Message)
+            End Try
         End If
+        sav.Dispose() : bm.Dispose()
     End Sub
 
     Private Sub Fbatcont() Handles Fbat.BatDiagCont
@@ -360,7 +365,7 @@ Partial Public Class DynoMonitor
                 End If
             End If
         Catch ex As TimeoutException
-            MsgBox("Not Fully Loaded: " & Str(i) & " Bytes of 51" & Chr(13) & "First Bytes:" & Str(ContCal(1)) & Str(ContCal(2)) & Str(ContCal(3)) & Chr(13) & "Retry Getting Calibrations.")
+            MsgBox("Not Fully Loaded: " & Str(i - 1) & " Bytes of 51" & Chr(13) & "First Bytes:" & Str(ContCal(1)) & Str(ContCal(2)) & Str(ContCal(3)) & Chr(13) & "Retry Getting Calibrations.")
             COMport.DiscardInBuffer()
 
         End Try
@@ -402,6 +407,7 @@ Partial Public Class DynoMonitor
             If cf > 9999 Then
                 MsgBox("This gives a calibration factor of " & Str(cf) & "." & Chr(13) & "The Maximum is 9999, so change the Decimal point, or Amplifyer Gain.")
                 cf = 9999
+                FcCals.TextBox23.Text = Str(cf)
             Else
                 FcCals.TextBox23.Text = Str(Int(Lcal * Val(FcCals.TextBox23.Text)))
             End If

@@ -295,8 +295,13 @@ Public Class FComp
         fname = InputBox("Enter Filename for Screen Shot", , "C:\Focus\DM5.JPG") 'Get filename from user
         If fname <> "" Then
             ' The typed extension is not checked; the file is always JPEG-encoded.
-            sshot.Save(fname, System.Drawing.Imaging.ImageFormat.Jpeg) 'Save Bitmap as JPEG
+            Try
+                sshot.Save(fname, System.Drawing.Imaging.ImageFormat.Jpeg) 'Save Bitmap as JPEG
+            Catch ex As Exception
+                MsgBox("Could not save " & fname & ": " & ex.Message)
+            End Try
         End If
+        g.Dispose() : sshot.Dispose()
 
 
     End Sub

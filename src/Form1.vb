@@ -73,9 +73,13 @@ Partial Public Class DynoMonitor
                     cpstr = InputBox("Baud Rate: " + Str(obdBR) + Chr(13) + "Typically 9600 or 38400" + Chr(13) + "Enter OBD Scanner Com Baud Rate ", "", Str(obdBR))
                     If cpstr <> "" Then obdBR = Val(cpstr)
                     OBDport.BaudRate = obdBR
-                    If (compt = 0) = False And OBDport.IsOpen = False Then
-                        OBDport.Open()
-                        FOBD.L1.Text = "OPEN"
+                    If (obdcom = 0) = False And OBDport.IsOpen = False Then
+                        Try
+                            OBDport.Open()
+                            FOBD.L1.Text = "OPEN"
+                        Catch
+                            MsgBox(comstr + " could not be opened.")
+                        End Try
                     End If
                 Else
                     End
@@ -83,11 +87,11 @@ Partial Public Class DynoMonitor
             End Try
 
             ' Close and reopen with short pauses so the port restarts on the settings chosen
-            ' above.
+            ' above; a port that did not open (0 = offline) stays closed.
             Thread.Sleep(20)
             If OBDport.IsOpen Then OBDport.Close()
             Thread.Sleep(20)
-            OBDport.Open()
+            If FOBD.L1.Text = "OPEN" Then OBDport.Open()
             If OBDport.IsOpen Then OBDport.Write(Chr(13) + "ATSP0" + Chr(13) + "ATE0" + Chr(13))        'for ELM OBD, auto protocol, no echo
 
             ' Set only after the port has been reopened, so the next click takes the hide path.

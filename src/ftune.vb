@@ -47,25 +47,25 @@ Public Class Ftune
 
       sw.Write("X Bins")
       For i = 1 To xn
-        sw.Write("," & xb(i).ToString)
+        sw.Write("," & xb(i).ToString(Globalization.CultureInfo.InvariantCulture))
       Next
       sw.WriteLine()
       sw.Write("Y Bins")
       For i = 1 To yn
-        sw.Write("," & yb(i).ToString("N2"))
+        sw.Write("," & yb(i).ToString("F2", Globalization.CultureInfo.InvariantCulture))
       Next
       sw.WriteLine()
       For j = 1 To yn
         sw.Write("Targ Row")
         For i = 1 To xn
-          sw.Write("," & t(1, i, j).ToString("N2"))
+          sw.Write("," & t(1, i, j).ToString("F2", Globalization.CultureInfo.InvariantCulture))
         Next
         sw.WriteLine()
       Next j
       For j = 1 To yn
         sw.Write("ACT Row")
         For i = 1 To xn
-          sw.Write("," & t(2, i, j).ToString("N2"))
+          sw.Write("," & t(2, i, j).ToString("F2", Globalization.CultureInfo.InvariantCulture))
         Next
         sw.WriteLine()
       Next j
@@ -73,8 +73,9 @@ Public Class Ftune
       For j = 1 To yn
         sw.Write("CORR Row")
         For i = 1 To xn
-          ' Corrections are written at full precision, while the other tables are rounded to N2.
-          sw.Write("," & t(3, i, j).ToString)
+          ' Corrections are written at full precision, while the other tables are rounded to two
+          ' decimals; all with "." and no group separators, as the comma-split loader reads them.
+          sw.Write("," & t(3, i, j).ToString(Globalization.CultureInfo.InvariantCulture))
         Next
         sw.WriteLine()
       Next j
@@ -333,9 +334,11 @@ Public Class Ftune
       ' The previous cell is kept so its highlight can be cleared below.
       OXI = xind
       OYI = yind
-      'Fix because of scale change 1 -> 0
+      'Fix because of scale change 1 -> 0, and of a smaller grid
       If OXI < 1 Then OXI = 1
       If OYI < 1 Then OYI = 1
+      If OXI > xn Then OXI = xn
+      If OYI > yn Then OYI = yn
       xind = 1
       yind = 1
       'find closest table col and row
@@ -578,14 +581,14 @@ Public Class Ftune
           sw.WriteLine("Z Title," & ztit)
           sw.Write("Actual")
           For i = 1 To xn
-            sw.Write("," & xb(i).ToString)
+            sw.Write("," & xb(i).ToString(Globalization.CultureInfo.InvariantCulture))
           Next
           sw.WriteLine()
           For j = 1 To yn
             ' Each exported row starts with its Y bin value, and the header row holds the X bins.
-            sw.Write(yb(j).ToString)
+            sw.Write(yb(j).ToString(Globalization.CultureInfo.InvariantCulture))
             For i = 1 To xn
-              sw.Write("," & t(2, i, j).ToString("N2"))
+              sw.Write("," & t(2, i, j).ToString("F2", Globalization.CultureInfo.InvariantCulture))
             Next
             sw.WriteLine()
           Next j
@@ -593,13 +596,13 @@ Public Class Ftune
           sw.WriteLine()
           sw.Write("Correction")
           For i = 1 To xn
-            sw.Write("," & xb(i).ToString)
+            sw.Write("," & xb(i).ToString(Globalization.CultureInfo.InvariantCulture))
           Next
           sw.WriteLine()
           For j = 1 To yn
-            sw.Write(yb(j).ToString)
+            sw.Write(yb(j).ToString(Globalization.CultureInfo.InvariantCulture))
             For i = 1 To xn
-              sw.Write("," & t(3, i, j).ToString)
+              sw.Write("," & t(3, i, j).ToString(Globalization.CultureInfo.InvariantCulture))
             Next
             sw.WriteLine()
           Next j

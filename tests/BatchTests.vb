@@ -94,6 +94,20 @@ Public Class BatchTests
     End Sub
 
     <Fact>
+    Public Sub BatchNestedLoopsRunAndAreEstimatedOnEveryOuterPassAndOneDigitValuesCount()
+        Dim bat = Save("BatchTests6.BAT", "1", "M2,.5", "2", "M3,.5", "L2,2", "L1,2", "M5", "END")
+        App.Ui(Sub() F.BatchFile.Text = bat)
+        Dim timeav As Double = App.Ui(Function()
+                                          F.ButBatRun.PerformClick()
+                                          Return App.Fld(F, "timeav")
+                                      End Function)
+        ' Two outer passes of: loop start, M2, two inner passes of (loop start, M3, L2), L1; then M5 and END.
+        Assert.Equal(2 * 1.5 + 14 * timeav, CDbl(App.Fld(F, "btimetot")), 3)
+        Dim seen = Setpoints(Function() Not App.Fld(F, "batrun"), 15)
+        Assert.Equal({"20", "30", "20", "30", "50"}, seen.Select(Function(s) s.Item1).SkipWhile(Function(s) s <> "20"))
+    End Sub
+
+    <Fact>
     Public Sub BatchOperatorButtonsContinuePauseSkipAndQuit()
         Dim bat = Save("BatchTests3.BAT", "WReady?", "M40,30", "M50,30", "END")
         App.Ui(Sub()

@@ -358,7 +358,7 @@ Public Class CalibrationTests
             App.Ui(Sub()
                        CC.TextBox3.Text = "1000"    ' bytes 26-27
                        CC.TextBox19.Text = "70000"  ' bytes 30-33
-                       CC.TextBox17.Text = "13"     ' low three bits of byte 7: 13 carries into the upper bits
+                       CC.TextBox17.Text = "13"     ' low three bits of byte 7: only 13's own low three bits, 5, are kept
                        CC.ButWrite.PerformClick()
                    End Sub)
             Dim sent = ContCal()
@@ -367,14 +367,14 @@ Public Class CalibrationTests
             ReadCC()
             Dim got = ContCal()
             Assert.Equal(sent, got)
-            Assert.Equal({232, 3, 112, 17, 1, 0, 13}, {got(25), got(26), got(29), got(30), got(31), got(32), got(6)}.Select(Function(b) CInt(b)).ToArray())
+            Assert.Equal({232, 3, 112, 17, 1, 0, 5}, {got(25), got(26), got(29), got(30), got(31), got(32), got(6)}.Select(Function(b) CInt(b)).ToArray())
             Assert.Equal({" 1000", " 70000", " 5"}, Texts(Function() {CC.TextBox3.Text, CC.TextBox19.Text, CC.TextBox17.Text}))
             App.Ui(Sub()
                        CC.TextBox17.Text = "2"
                        CC.ButWrite.PerformClick()
                    End Sub)
             ReadCC()
-            Assert.Equal(10, CInt(ContCal()(6)))
+            Assert.Equal(2, CInt(ContCal()(6)))
             Assert.Equal(" 2", App.Ui(Function() CC.TextBox17.Text))
         End Using
     End Sub

@@ -92,11 +92,19 @@ Public Class DeviceTests
             Assert.InRange(Val(row(c)), 15, 700)
         Finally
             App.Ui(Sub() If A("daqon") Then F.ButDaq.PerformClick())
-            App.Ui(Sub() F.DAQport.Close())
         End Try
         Assert.False(App.Ui(Function() d.Visible))
         Assert.Equal("OFF", App.Ui(Function() F.DaqBox.Text))
         Assert.Contains("Half, .5, 10, 0, 1000, 0,True", IO.File.ReadAllText(cal))
+        ' Off leaves COM4 open; on again with a port that is not there, and then another, DAQ stays off.
+        Dim done = App.Post(Sub() F.ButDaq.PerformClick())
+        App.Answer("17")
+        App.Answer(cal)
+        App.Answer("18")
+        App.Answer()
+        Assert.True(done.AsyncWaitHandle.WaitOne(20000))
+        Assert.False(App.Ui(Function() A("daqon") OrElse F.DAQport.IsOpen OrElse d.Visible))
+        App.SetFld(F, "daqcompt", 4)
     End Sub
 
     <Fact>
@@ -110,6 +118,10 @@ Public Class DeviceTests
                        Assert.True(App.WaitFor(Function() c.Visible AndAlso A("ts")(16).Text <> ""))
                    End Sub
         show()
+        ' Each channel has its own offset box: channel 33's keeps its text when channel 23's changes.
+        Dim ofs33 As String = App.Ui(Function() A("tbd")(33).Text)
+        App.Ui(Sub() A("tbd")(23).Text = "-23")
+        Assert.Equal(ofs33, App.Ui(Function() A("tbd")(33).Text))
         Assert.Equal({"Half", "0.5", "10", "False", "4", "16"}, App.Ui(Function() {A("lcd")(2).Text, A("tf")(2).Text, A("tbd")(2).Text,
                                                                              A("acb")(3).Checked.ToString(), c.DPBox.Text, c.DCBox.Text}))
         App.Ui(Sub()
@@ -198,7 +210,14 @@ Public Class DeviceTests
         End Try
         Assert.False(App.Ui(Function() F.FSport.IsOpen))
         Assert.True(App.WaitFor(Function() F.TextBox26.Text = "N/A" AndAlso F.TBFW.Text = " OFF "))
-        App.SetFld(F, "fSource", "COM")
+        ' A port that is not there, and then another: the scale stays off.
+        Dim done = App.Post(Sub() F.Fuelbut.PerformClick())
+        App.Answer("17")
+        App.Answer("18")
+        App.Answer()
+        Assert.True(done.AsyncWaitHandle.WaitOne(20000))
+        Assert.False(App.Ui(Function() A("FSon") OrElse F.FSport.IsOpen))
+        App.SetFld(F, "fSource", "COM") : App.SetFld(F, "fscompt", 2)
     End Sub
 
     <Fact>
@@ -268,6 +287,13 @@ Public Class DeviceTests
     Public Sub EmissionsType0And1ReachReadoutsAndLog()
         Dim dev = StartDevices("emissions1 6")
         Try
+            ' A port that is not there, and then another: the analyser stays off.
+            App.SetFld(F, "EmisCompt", 17)
+            Dim done = App.Post(Sub() F.ButEmiss.PerformClick())
+            App.Answer("18")
+            App.Answer()
+            Assert.True(done.AsyncWaitHandle.WaitOne(20000))
+            Assert.False(App.Ui(Function() A("emiss") OrElse F.EMISport.IsOpen))
             Dim n = App.ReadShared(A("SaveFile")).Length
             EmissionsOn(3, 0)
             Dim gas = Function() As Double()
@@ -335,6 +361,42 @@ Public Class DeviceTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub DataFileRowsLineUpWithTheirHeaderWithEmissionsAndDaq()
+        Dim dat = Path.Combine(App.Dir, "EmisDaq.DAT"), v As Double() = A("DAQval"), onv As Boolean() = A("danaon"), label As String() = A("danalabel")
+        Dim was = {onv(2), label(2)}
+        EmissionsOn(3, 0)
+        Try
+            App.Ui(Sub()
+                       onv(2) = True : label(2) = "Probe"
+                       App.SetFld(F, "savedat", False) : App.SetFld(F, "efirst", False)
+                       App.SetFld(F, "daqon", True) : App.SetFld(F, "daqfirst", False)
+                   End Sub)
+            Dim done = App.Post(Sub() F.ButSav.PerformClick())
+            App.Answer(dat)
+            Assert.True(done.AsyncWaitHandle.WaitOne(20000))
+            Const k = 2
+            Dim gas As Double() = App.Ui(Function()
+                                             v(k) = 1234.5
+                                             F.ButSav.PerformClick()
+                                             Return New Double() {A("eo2"), A("esmok2")}
+                                         End Function)
+            Dim l = File.ReadAllLines(dat), head = l(1).Split(","c), row = l(3).Split(","c)
+            ' Emission columns come before the DAQ channels, in the header as in the rows.
+            Assert.Equal(head.Length, row.Length)
+            Assert.Equal(Array.IndexOf(head, """O2""") + 8, Array.IndexOf(head, """" & label(k) & """"))
+            Assert.Equal(gas(0), Val(row(Array.IndexOf(head, """O2"""))), 3)
+            Assert.Equal(gas(1), Val(row(Array.IndexOf(head, """K"""))), 3)
+            Assert.Equal(1234.5, Val(row(Array.IndexOf(head, """" & label(k) & """"))))
+        Finally
+            App.Ui(Sub()
+                       App.SetFld(F, "daqon", False) : App.SetFld(F, "savedat", False)
+                       onv(2) = was(0) : label(2) = was(1)
+                   End Sub)
+            EmissionsOff()
+        End Try
+    End Sub
+
     ''' <summary>Ticks the OBD window's boxes (1-11) listed, unticks the rest.</summary>
     Shared Sub Tick(ParamArray boxes As Integer())
         App.Ui(Sub()
@@ -379,6 +441,27 @@ Public Class DeviceTests
     End Sub
 
     <Fact>
+    Public Sub ObdPortThatDoesNotOpenLeavesTheWindowOffline()
+        Dim o As Global.DynoMonitor.OBD = A("FOBD")
+        Try
+            ' 0 = offline, and a port that does not exist either, with the dyno port set: the window shows, closed.
+            For Each answer In {"0", "19"}
+                App.SetFld(F, "obdcom", 0)
+                App.Post(Sub() F.ButOBD.PerformClick())
+                App.Answer(answer)
+                App.Answer("38400")
+                If answer = "19" Then App.Answer()
+                Assert.True(App.WaitFor(Function() o.Visible), "no OBD window after " & answer)
+                Assert.Equal("CLOSED", App.Ui(Function() o.L1.Text))
+                Assert.False(F.OBDport.IsOpen)
+                ObdOff()
+            Next
+        Finally
+            App.SetFld(F, "obdcom", 5)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub ObdPidFormulas()
         Dim o As Global.DynoMonitor.OBD = A("FOBD")
         ' Box i asks PID pid(i) with size(i) data bytes.
@@ -392,7 +475,7 @@ Public Class DeviceTests
                             Case "0C" : Return x / 4
                             Case "0E" : Return x / 2 - 64
                             Case "10" : Return x / 100
-                            Case "14", "15" : Return Int(x / 255) / 200
+                            Case "14", "15" : Return Int(x / 256) / 200
                         End Select
                         Return x
                     End Function

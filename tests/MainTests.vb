@@ -101,6 +101,29 @@ Public Class MainTests
     End Sub
 
     <Fact>
+    Public Sub HistoryChartsScrollPast600PointsWithAnAnalogChannelUnused()
+        Dim f = App.Form, fact = Arr("anafact"), was = fact(2)
+        Assert.True(App.WaitFor(Function() App.Fld(f, "time") > 31, 40), "the charts do not scroll yet")
+        Try
+            ' Channel 2 unused: its trace is empty while the others are full.
+            Dim t0 As Double = App.Ui(Function()
+                                          fact(2) = 0
+                                          f.Chart3.Series(1).Points.Clear()
+                                          For k = 0 To 3
+                                              Do While f.Chart2.Series(k).Points.Count <= 605
+                                                  f.Chart2.Series(k).Points.Insert(0, New Global.System.Windows.Forms.DataVisualization.Charting.DataPoint())
+                                              Loop
+                                          Next
+                                          Return LastX(f)
+                                      End Function)
+            Assert.True(App.WaitFor(Function() LastX(f) >= t0 + 1, 10), "the charts stopped")
+            Assert.Equal(0, App.Ui(Function() f.Chart3.Series(1).Points.Count))
+        Finally
+            App.Ui(Sub() fact(2) = was)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub LogWritesRowsEveryIntervalWithTheAnnotation()
         Dim f = App.Form
         Dim log As String = App.Fld(f, "SaveFile")

@@ -301,6 +301,26 @@ Public Class PullTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub PullWindowOpenedOnANewRpmScaleListsEachAnalogOnce()
+        Dim max As String = App.Ui(Function() F.TBRpmMax.Text)
+        Dim o = OpenPull()
+        Try
+            For Each m In {"7000", max}
+                App.Ui(Sub()
+                           F.ButPull.PerformClick()
+                           F.TBRpmMax.Text = m
+                           F.ButPull.PerformClick()
+                       End Sub)
+                Dim labels As String() = App.Fld(F, "analabel")
+                Assert.Equal({"NONE"}.Concat(labels.Skip(1).Take(4)).ToArray(), CType(App.Ui(Function() P.ListBox1.Items.Cast(Of Object).Select(Function(x) CStr(x)).ToArray()), String()))
+            Next
+        Finally
+            App.Ui(Sub() F.TBRpmMax.Text = max)
+            ClosePull(o)
+        End Try
+    End Sub
+
     Shared Function RF() As Global.DynoMonitor.FRPMFact
         Return App.Fld(F, "frpmfact")
     End Function

@@ -57,6 +57,8 @@ Public Class ToolTests
             App.Post(Sub() f.BuTune.PerformClick())
             App.Answer(cfg)
             Assert.True(App.WaitFor(Function() t.Visible AndAlso t.Ltit.Text = "Test tune"), "the tune file was not loaded")
+            ' The last cell lit lies outside the smaller table configured below.
+            Feed(5000, 100, 13.5)
             App.Ui(Sub() t.BCfg.PerformClick())
             Assert.True(App.Ui(Function() c.Visible AndAlso c.TBXn.Text = " 5" AndAlso c.Tbxs.Text = " 1000" AndAlso c.RBX1.Checked AndAlso c.RBZ1.Checked))
             App.Ui(Sub()
@@ -83,8 +85,10 @@ Public Class ToolTests
             ' The cell goes on accumulating live readings between the read and the export.
             Assert.InRange(Val(l(6).Split(","c)(1)), act - 0.2, act + 0.2)
             Assert.Equal({"", "Correction,1500,3000,4500,6000"}, l.Skip(8).Take(2))
-            ' Close saves the two boxes as they are shown.
+            ' Close saves the two boxes as they are shown, and values of 1000 and more as they are.
+            Dim tt As Double(,,) = App.Fld(t, "t")
             App.Ui(Sub()
+                       tt(1, 1, 1) = 1234.5
                        t.CBAccum.Checked = False : t.CBFuel.Checked = True
                        t.ButClose.PerformClick()
                    End Sub)
@@ -98,6 +102,7 @@ Public Class ToolTests
             ' Opened again, the form shows the saved table without asking.
             App.Ui(Sub() f.BuTune.PerformClick())
             Assert.True(App.Ui(Function() t.Visible AndAlso t.Ltit.Text = "Boost map" AndAlso t.Table1.ColumnCount = 4))
+            Assert.Equal({1234.5, 14.7}, App.Ui(Function() New Double() {t.Table1(0, 0).Value, t.Table1(1, 0).Value}))
         Finally
             App.Ui(Sub()
                        If t.Visible Then f.BuTune.PerformClick()
@@ -241,6 +246,26 @@ Public Class ToolTests
                    End Sub)
             Assert.True(App.WaitFor(Function() fc.TBRead.Text.Contains(" CM 250 "), 15), "the controller did not take M250")
             Assert.Equal(250.0, App.Ui(Function() App.Fld(f, "setpt")))
+            ' A port that is not there asks for another: Cancel, or one not there either, leaves it closed.
+            For Each answer In {"Cancel", "18"}
+                App.Ui(Sub()
+                           If f.COMport.IsOpen Then fc.B10.PerformClick()
+                           fc.TBPort.Text = "17"
+                       End Sub)
+                Dim done = App.Post(Sub() fc.B10.PerformClick())
+                If answer = "Cancel" Then
+                    App.Answer(Nothing, answer)
+                Else
+                    App.Answer(answer)
+                    App.Answer()
+                End If
+                Assert.True(done.AsyncWaitHandle.WaitOne(20000))
+                Assert.True(App.Ui(Function() fc.LSTAT.Text = "CLOSED" AndAlso Not f.COMport.IsOpen))
+            Next
+            App.Ui(Sub()
+                       fc.TBPort.Text = "1" : fc.B10.PerformClick()
+                   End Sub)
+            Assert.True(App.Ui(Function() fc.LSTAT.Text = "OPEN"))
             ' Its close box only hides it (COM: opens it again below).
             App.Ui(Sub() fc.Close())
             Assert.True(App.Ui(Function() Not fc.Visible AndAlso Not fc.IsDisposed))
@@ -368,6 +393,16 @@ Public Class ToolTests
             App.Answer("2")
             got = ""
             Assert.True(Heard(s, "/SELECT|DynoB", got))
+            ' A number below 1, or one that rounds past the last dyno, sends nothing.
+            For Each answer In {"-1", "2.6"}
+                send("/SELECT|DynoA|DynoB")
+                App.Answer(answer)
+            Next
+            send("/SELECT|DynoA|DynoB")
+            App.Answer("1.4")
+            got = ""
+            Assert.True(Heard(s, "/SELECT|DynoA", got))
+            Assert.Equal("/SELECT|DynoA", got)
             ' While online, controller commands go to the server.
             App.Ui(Sub() f.BuTare.PerformClick())
             got = ""
@@ -399,20 +434,62 @@ Public Class ToolTests
         Return False
     End Function
 
+    ''' <summary>Starts another copy of the program in folder d, as the README says, with argument arg.</summary>
+    Shared Function StartCopy(d As String, arg As String) As Process
+        Dim run As New ProcessStartInfo("bash", "-c ""exec mono " & App.Root & "/src/bin/Debug/net48/DynoMonitor.exe " & arg & " >/dev/null 2>&1""") With {
+            .UseShellExecute = False, .WorkingDirectory = d}
+        run.EnvironmentVariables("MONO_IOMAP") = "all"
+        run.EnvironmentVariables("LD_PRELOAD") = App.Root & "/stubs/bin/modemlines.so"
+        Return Process.Start(run)
+    End Function
+
+    <Fact>
+    Public Sub StartOnAMissingPortTakesTheAnswerAndRunsWhenItFailsToo()
+        ' No controller on COM9, and nothing listening for the online dyno.
+        Dim srv As New TcpListener(IPAddress.Loopback, 0)
+        srv.Start()
+        Dim closed = CType(srv.LocalEndpoint, IPEndPoint).Port
+        srv.Stop()
+        ' "o" goes online, "9" asks for the baud rate and opens COM9: each fails, says so, and the program runs on.
+        For Each answer In {"o", "9"}
+            Dim d = Path.Combine(App.Dir, "start" & answer), cal = Path.Combine(d, "PortCal.CSV"), log = Path.Combine(d, "PortLOG.CSV")
+            Directory.CreateDirectory(d)
+            File.WriteAllLines(cal, App.CalLines().Select(Function(l) If(l = "ComPort, 1", "ComPort, 9", If(l.StartsWith("IPort,"), "IPort," & closed, l))))
+            Dim prog = StartCopy(d, cal), asked = False
+            Try
+                Assert.True(Waited(Function()
+                                       Dim w = App.Sh("xdotool", "search", "--onlyvisible", "--name", """^Enter New Com Port Number$""").Trim()
+                                       Dim ok = App.Sh("xdotool", "search", "--onlyvisible", "--name", """^OK$""").Trim()
+                                       If w <> "" And Not asked Then
+                                           App.Sh("xdotool", "windowfocus", "--sync", w.Split(ChrW(10))(0))
+                                           App.Sh("xdotool", "key", "ctrl+a")
+                                           App.Sh("xdotool", "type", answer & vbLf)
+                                           asked = True
+                                       ElseIf ok <> "" Then
+                                           App.Sh("xdotool", "windowfocus", "--sync", ok.Split(ChrW(10))(0))
+                                           App.Sh("xdotool", "key", "Return")
+                                       End If
+                                       Return File.Exists(log) AndAlso App.ReadShared(log).Contains("""1:Oil""")
+                                   End Function, 60), "the program did not start after " & answer)
+                Assert.True(asked)
+                Assert.False(prog.HasExited)
+            Finally
+                If Not prog.HasExited Then prog.Kill()
+            End Try
+        Next
+    End Sub
+
     <Fact>
     Public Sub ChoseAsksForTheCalibrationFileAndUsesIt()
-        Dim d = Path.Combine(App.Dir, "chose"), cal = Path.Combine(d, "PickCal.CSV")
+        ' The folder's name has "cal" and a dot in it, the file's name no dot: the log is named from the file's name.
+        Dim d = Path.Combine(App.Dir, "chose.local"), cal = Path.Combine(d, "PickCal")
         Directory.CreateDirectory(d)
         File.WriteAllLines(cal, App.CalLines())
-        File.WriteAllText(Path.Combine(d, "PickLOG.CSV"), "older log")
+        File.WriteAllText(Path.Combine(d, "PickLOG"), "older log")
         Dim dev = App.StartDevices(d, "controller 1", App.OnlinePort + 10007), prog As Process = Nothing
         Try
             Assert.True(Waited(Function() File.Exists(Path.Combine(d, "COM1")), 30))
-            Dim run As New ProcessStartInfo("bash", "-c ""exec mono " & App.Root & "/src/bin/Debug/net48/DynoMonitor.exe chose >/dev/null 2>&1""") With {
-                .UseShellExecute = False, .WorkingDirectory = d}
-            run.EnvironmentVariables("MONO_IOMAP") = "all"
-            run.EnvironmentVariables("LD_PRELOAD") = App.Root & "/stubs/bin/modemlines.so"
-            prog = Process.Start(run)
+            prog = StartCopy(d, "chose")
             Dim w = ""
             Assert.True(Waited(Function()
                                   w = App.Sh("xdotool", "search", "--name", """Load Calibration File""").Trim()
@@ -422,10 +499,10 @@ Public Class ToolTests
             App.Sh("xdotool", "type", cal)
             App.Sh("xdotool", "key", "Return")
             Dim bak = Path.Combine(d, "PickLOGBAK.CSV")
-            Assert.True(Waited(Function() File.Exists(bak) AndAlso App.ReadShared(Path.Combine(d, "PickLOG.CSV")).Contains("""1:Oil"""), 30),
+            Assert.True(Waited(Function() File.Exists(bak) AndAlso App.ReadShared(Path.Combine(d, "PickLOG")).Contains("""1:Oil"""), 30),
                         "the picked calibration's log was not opened")
             Assert.Equal("older log", File.ReadAllText(bak))
-            Assert.StartsWith("""Brightline Instruments Dyno Controller Log Version: T1", App.ReadShared(Path.Combine(d, "PickLOG.CSV")))
+            Assert.StartsWith("""Brightline Instruments Dyno Controller Log Version: T1", App.ReadShared(Path.Combine(d, "PickLOG")))
         Finally
             If prog IsNot Nothing AndAlso Not prog.HasExited Then prog.Kill()
             App.Sh("kill", dev.Id.ToString())
