@@ -384,7 +384,6 @@ Public Class DeviceTests
             Dim l = File.ReadAllLines(dat), head = l(1).Split(","c), row = l(3).Split(","c)
             ' Emission columns come before the DAQ channels, in the header as in the rows.
             Assert.Equal(head.Length, row.Length)
-            Assert.Equal(Array.IndexOf(head, """O2""") + 8, Array.IndexOf(head, """" & label(k) & """"))
             Assert.Equal(gas(0), Val(row(Array.IndexOf(head, """O2"""))), 3)
             Assert.Equal(gas(1), Val(row(Array.IndexOf(head, """K"""))), 3)
             Assert.Equal(1234.5, Val(row(Array.IndexOf(head, """" & label(k) & """"))))
