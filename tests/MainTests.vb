@@ -110,16 +110,23 @@ Public Class MainTests
                                           fact(2) = 0
                                           f.Chart3.Series(1).Points.Clear()
                                           For k = 0 To 3
-                                              Do While f.Chart2.Series(k).Points.Count <= 605
+                                              Do While f.Chart2.Series(k).Points.Count < 700
                                                   f.Chart2.Series(k).Points.Insert(0, New Global.System.Windows.Forms.DataVisualization.Charting.DataPoint())
                                               Loop
                                           Next
                                           Return LastX(f)
                                       End Function)
-            Assert.True(App.WaitFor(Function() LastX(f) >= t0 + 1, 10), "the charts stopped")
+            Assert.True(App.WaitFor(Function() LastX(f) >= t0 + 1, 5), "the charts stopped")
             Assert.Equal(0, App.Ui(Function() f.Chart3.Series(1).Points.Count))
         Finally
-            App.Ui(Sub() fact(2) = was)
+            App.Ui(Sub()
+                       fact(2) = was
+                       For k = 0 To 3
+                           Do While f.Chart2.Series(k).Points.Count > 601
+                               f.Chart2.Series(k).Points.RemoveAt(0)
+                           Loop
+                       Next
+                   End Sub)
         End Try
     End Sub
 

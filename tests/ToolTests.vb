@@ -57,8 +57,6 @@ Public Class ToolTests
             App.Post(Sub() f.BuTune.PerformClick())
             App.Answer(cfg)
             Assert.True(App.WaitFor(Function() t.Visible AndAlso t.Ltit.Text = "Test tune"), "the tune file was not loaded")
-            ' The last cell lit lies outside the smaller table configured below.
-            Feed(5000, 100, 13.5)
             App.Ui(Sub() t.BCfg.PerformClick())
             Assert.True(App.Ui(Function() c.Visible AndAlso c.TBXn.Text = " 5" AndAlso c.Tbxs.Text = " 1000" AndAlso c.RBX1.Checked AndAlso c.RBZ1.Checked))
             App.Ui(Sub()
@@ -176,6 +174,14 @@ Public Class ToolTests
             Assert.Equal(12.5, tt(1, 5, 4))
             Assert.Equal(12.5, App.Ui(Function() CDbl(t.Table1(4, 3).Value)))
             Assert.Equal(0.0, tt(3, 2, 3))
+            ' A smaller table, configured while the cell lit last (5, 4) lies outside it, takes the next reading.
+            Dim c As Global.DynoMonitor.FtuneCal = App.Fld(t, "FtuneCal")
+            App.Ui(Sub()
+                       App.Run(t, "BCfg_Click", Nothing, EventArgs.Empty)
+                       c.TBXn.Text = "2" : c.TBYn.Text = "2"
+                       App.Run(t, "BCfg_Click", Nothing, EventArgs.Empty)
+                   End Sub)
+            Assert.Equal({1, 1}, Feed(800, 0, 14))
         Finally
             App.Ui(Sub()
                        If t.Visible Then f.BuTune.PerformClick()
