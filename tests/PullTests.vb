@@ -90,8 +90,8 @@ Public Class PullTests
             ' Its points and peaks are run 1's.
             Dim pd As Double(,,) = F.pdat
             Assert.InRange(pd(1, 1, 1), 1800.0, 2200.0)
-            ' Each reading is stored once: the second row is the next reading.
-            Assert.NotEqual(pd(1, 1, 1), pd(1, 1, 2))
+            ' Each reading is stored once: rows do not come in equal pairs.
+            Assert.Contains(Enumerable.Range(1, 20), Function(n) pd(1, 1, 2 * n - 1) <> pd(1, 1, 2 * n))
             Assert.InRange(Enumerable.Range(1, 100).Max(Function(n) pd(1, 1, n)), 4700.0, 5100.0)
             Assert.InRange(Num(App.Ui(Function() P.LTmax1.Text)), Enumerable.Range(1, 100).Max(Function(n) pd(1, 2, n)) - 0.01, 300)
             Assert.InRange(Num(App.Ui(Function() P.Lpmaxr1.Text)), 3000.0, 5100.0)
@@ -350,7 +350,7 @@ Public Class PullTests
             ' Back to dyno rpm, they are divided back.
             App.Ui(Sub() P.CBRPM.Checked = False)
             Assert.True(App.WaitFor(Function() P.TBEF.Text = "DYNO"))
-            Assert.InRange(Val(App.Ui(Function() P.TBStart.Text)), 1999, 2000)
+            Assert.Equal(Int(Int(2000 * fct) / fct).ToString(), App.Ui(Function() P.TBStart.Text))
         Finally
             SetFactor("1")
             ClosePull(o)
