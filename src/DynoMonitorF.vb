@@ -46,6 +46,8 @@ Partial Public Class DynoMonitor
         fpull.Chart2.Series(6).Points.Clear()
         fpull.Chart1.ChartAreas(0).BackColor = Color.DarkGray
         fpull.Chart2.ChartAreas(0).BackColor = Color.DarkGray
+        ' The axes start at the start speed as it stands now.
+        prpm1 = Val(fpull.TBStart.Text)
         If fpull.CBRPM.Checked Then
             fpull.Chart1.ChartAreas(0).AxisX.Maximum = tgrafX * prpmfact
             fpull.Chart1.ChartAreas(0).AxisX.Minimum = prpm1
