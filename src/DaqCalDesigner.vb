@@ -1,4 +1,0 @@
-Partial Class DaqCal
-    Inherits System.Windows.Forms.Form
-
-End Class
