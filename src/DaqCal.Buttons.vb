@@ -1,13 +1,6 @@
 Partial Public Class DaqCal
     Inherits System.Windows.Forms.Form
 
-    ''' <summary>
-    ''' Both delegates carry no sender or arguments. A handler attached to several DaqCal instances
-    ''' cannot tell which one raised the event.
-    ''' </summary>
-    Public Delegate Sub closePWEventHandler()
-    Public Delegate Sub daqabortEventHandler()
-
     Private Sub ButAnaClose_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ButAnaClose.Click
         ' RaiseEvent calls subscribers synchronously on the UI thread, in the order they
         ' subscribed. An exception in one skips the rest and escapes this click handler.

@@ -315,7 +315,7 @@ Partial Public Class DaqCal
     Friend WithEvents TB21 As System.Windows.Forms.TextBox
     Friend WithEvents Button1 As System.Windows.Forms.Button
 
-    Public Event closePW As closePWEventHandler
+    Public Event closePW()
 
-    Public Event daqabort As daqabortEventHandler
+    Public Event daqabort()
 End Class

@@ -11,7 +11,7 @@ Partial Public Class DynoMonitor
     '----------------------------
 
 
-    Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButBatRun.Click
+    Private Sub ButBatRun_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButBatRun.Click
         'Starts or Stops Batch Running   
         Dim tfcnt(20) As Integer
         ' One button both starts and stops. If the file does not exist, batrun stays False and
@@ -168,7 +168,7 @@ Partial Public Class DynoMonitor
         COMout(sendcmd) : ft = Val(TTLCmd.Text)
     End Sub
 
-    Private Sub TextBox29_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DrvCycBox.TextChanged
+    Private Sub DrvCycBox_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DrvCycBox.TextChanged
 
     End Sub
 
@@ -288,7 +288,7 @@ Partial Public Class DynoMonitor
     End Sub
 
 
-    Private Sub Qa() Handles daqform.closeQW
+    Private Sub DaqFormClose() Handles daqform.closeQW
         'SUb is kicked off when form is closed, turns off Data Aquistion and closes CAl Form
         ButDaq.PerformClick()
     End Sub
@@ -361,12 +361,12 @@ Partial Public Class DynoMonitor
     End Sub
 
 
-    Private Sub Za() Handles daqcal.closePW
+    Private Sub DaqCalClose() Handles daqcal.closePW
         ' exit ACTION called when exiting master window
         DaqCalBut.PerformClick()
     End Sub
 
-    Private Sub ZDaqAbort() Handles daqcal.daqabort
+    Private Sub DaqCalAbort() Handles daqcal.daqabort
         ' Abort hides the form without reading its fields, so edits are dropped.
         daqcal.Hide()
     End Sub

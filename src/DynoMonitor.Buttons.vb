@@ -223,7 +223,7 @@ Partial Public Class DynoMonitor
     ''' Settings are saved and the network link is closed before files 1 and 2, which include the
     ''' log, are closed.
     ''' </summary>
-    Private Sub ButEx_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButEx.Click
+    Private Sub ButEx_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButEx.Click
         dynotype = TBDynoType.Text
         ver = VerBox.Text
         savecal()
@@ -283,7 +283,7 @@ Partial Public Class DynoMonitor
     ''' order is: base columns, then SAE columns only when saeauto, then emission columns, then
     ''' enabled DAQ channels in channel order. Rows written to this file must follow the same order.
     ''' </summary>
-    Private Sub ButLog_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButLog.Click
+    Private Sub ButLog_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButLog.Click
         Dim filed As New System.Windows.Forms.SaveFileDialog
         With filed
             .FileName = SaveFile
@@ -436,11 +436,11 @@ Partial Public Class DynoMonitor
         End If
     End Sub
 
-    Private Sub z17() Handles Ftune.closeTune
+    Private Sub TuneClose() Handles Ftune.closeTune
         Ftune.Hide()
     End Sub
 
-    Private Sub Z_GageAbort() Handles fgage.gageAbort
+    Private Sub GageAbort() Handles fgage.gageAbort
         fgage.Hide()
     End Sub
 
@@ -448,7 +448,7 @@ Partial Public Class DynoMonitor
     ''' The highest-numbered checked button of the 12 wins. If none is checked, K stays 0 and entry
     ''' 0 is used.
     ''' </summary>
-    Private Sub Z_Gageset() Handles fgage.GageSet
+    Private Sub GageSet() Handles fgage.GageSet
         Dim K As Integer
         For gi As Integer = 1 To 12
             If grb(gi).Checked Then
@@ -463,7 +463,7 @@ Partial Public Class DynoMonitor
     ''' <summary>
     ''' Clicks are ignored while the picker is open, so gindex cannot change under an open picker.
     ''' </summary>
-    Private Sub PictureBox6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PBG4.Click
+    Private Sub PBG4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PBG4.Click
         If fgage.Visible Then
             Exit Sub
         End If

@@ -298,11 +298,11 @@ Partial Public Class DynoMonitor
         Next
         form2.Hide()
     End Sub
-    Private WithEvents form3 As New Cals
-    Private Sub Ba() Handles form3.closeCW
+    Private WithEvents Cals As New Cals
+    Private Sub Ba() Handles Cals.closeCW
         CalBut.PerformClick()
     End Sub
-    Private Sub Bs() Handles form3.savecalbut
+    Private Sub Bs() Handles Cals.savecalbut
         takecals()
         Dim theDialog1 As New SaveFileDialog
         With theDialog1
@@ -317,7 +317,7 @@ Partial Public Class DynoMonitor
         End If
         theDialog1 = Nothing
     End Sub
-    Private Sub Bl() Handles form3.Loadcalbut
+    Private Sub Bl() Handles Cals.Loadcalbut
         Dim theDialog2 As New OpenFileDialog
         With theDialog2
             .FileName = CalFile
@@ -333,101 +333,101 @@ Partial Public Class DynoMonitor
         showcals()
     End Sub
     Private Sub CalBut_Click(sender As System.Object, e As System.EventArgs) Handles CalBut.Click
-        If form3.Visible = True Then
+        If Cals.Visible = True Then
             takecals()
-            form3.Hide()
+            Cals.Hide()
         Else
-            form3.Show()
+            Cals.Show()
             showcals()
         End If
     End Sub
     ' The window's boxes into the calibration, as SET and Save take them.
     Private Sub takecals()
-        inert = Val(form3.TBInert.Text)
-        inerteng = Val(form3.TBIeng.Text)
-        rollerdiam = Val(form3.TBRollerDiam.Text)
-        torqoff = Val(form3.TextBox1.Text)
-        torqfact = Val(form3.TextBox2.Text)
-        frictoff = Val(form3.TextBox3.Text)
-        frictfact = Val(form3.TextBox4.Text)
-        FrictQuad = Val(form3.TextBox10.Text)
-        saetemp = Val(form3.TextBox7.Text)
-        torqueAF = Val(form3.TextBox8.Text)
-        speedaf = Val(form3.TextBox9.Text)
-        saeauto = form3.SAEON.Checked
-        powmaxu = form3.CbMaxPowUnits.Checked
-        tagline = form3.TBTagLineInput.Text
-        dynotype = form3.TBDynoType.Text
-        dynoMaxTrq = Val(form3.TBDTMax.Text)
-        rpm2L = form3.TBR2L.Text
-        rpm2fact = Val(form3.TBR2F.Text)
-        rpm2off = Val(form3.TBR2O.Text)
-        rpm2av = Val(form3.TBR2A.Text)
-        rpm1fact = Val(form3.TBRPM1Fact.Text)
-        gr = Val(form3.TBGR.Text)
-        EF = Val(form3.TBEF.Text)
-        Elect = form3.CBE.Checked
-        SchT = form3.TBAT.Text
-        SchP = form3.TBAP.Text
-        SchR = form3.TBAR.Text
-        lowrpm1 = Val(form3.TBLA1.Text)
-        IPAs = form3.TBIPA.Text
-        IPorts = form3.TBiPort.Text
+        inert = Val(Cals.TBInert.Text)
+        inerteng = Val(Cals.TBIeng.Text)
+        rollerdiam = Val(Cals.TBRollerDiam.Text)
+        torqoff = Val(Cals.TextBox1.Text)
+        torqfact = Val(Cals.TextBox2.Text)
+        frictoff = Val(Cals.TextBox3.Text)
+        frictfact = Val(Cals.TextBox4.Text)
+        FrictQuad = Val(Cals.TextBox10.Text)
+        saetemp = Val(Cals.TextBox7.Text)
+        torqueAF = Val(Cals.TextBox8.Text)
+        speedaf = Val(Cals.TextBox9.Text)
+        saeauto = Cals.SAEON.Checked
+        powmaxu = Cals.CbMaxPowUnits.Checked
+        tagline = Cals.TBTagLineInput.Text
+        dynotype = Cals.TBDynoType.Text
+        dynoMaxTrq = Val(Cals.TBDTMax.Text)
+        rpm2L = Cals.TBR2L.Text
+        rpm2fact = Val(Cals.TBR2F.Text)
+        rpm2off = Val(Cals.TBR2O.Text)
+        rpm2av = Val(Cals.TBR2A.Text)
+        rpm1fact = Val(Cals.TBRPM1Fact.Text)
+        gr = Val(Cals.TBGR.Text)
+        EF = Val(Cals.TBEF.Text)
+        Elect = Cals.CBE.Checked
+        SchT = Cals.TBAT.Text
+        SchP = Cals.TBAP.Text
+        SchR = Cals.TBAR.Text
+        lowrpm1 = Val(Cals.TBLA1.Text)
+        IPAs = Cals.TBIPA.Text
+        IPorts = Cals.TBiPort.Text
         If gr = 0 Then gr = 1
         If rpm1fact = 0 Then rpm1fact = 1
-        If form3.CBCalDate.Checked = True Then lastcal = Now.Date
+        If Cals.CBCalDate.Checked = True Then lastcal = Now.Date
         If torqueAF < 0 Then torqueAF = 0
         If torqueAF > 0.99 Then torqueAF = 0.99
         If speedaf > 0.99 Then speedaf = 0.99
         If saetemp < 15 Then saetemp = 15
         If saetemp > 35 Then saetemp = 35
-        saepress = Val(form3.TextBox6.Text)
+        saepress = Val(Cals.TextBox6.Text)
         If saepress < 90 Then saepress = 90
         If saepress > 105 Then saepress = 105
-        saerh = Val(form3.TextBox5.Text)
+        saerh = Val(Cals.TextBox5.Text)
         Lrpm2.Text = rpm2L
         TBDynoType.Text = dynotype
     End Sub
     ' The calibration into the window's boxes, as its opening and Load show them.
     Private Sub showcals()
-        form3.TBInert.Text = inert
-        form3.TBIeng.Text = inerteng
-        form3.TBRollerDiam.Text = rollerdiam
-        form3.TextBox9.Text = speedaf
-        form3.TextBox8.Text = torqueAF
-        form3.TextBox1.Text = torqoff
-        form3.TextBox2.Text = torqfact
-        form3.TextBox3.Text = frictoff
-        form3.TextBox4.Text = frictfact
-        form3.TextBox10.Text = FrictQuad
-        form3.TextBox7.Text = saetemp
-        form3.TextBox6.Text = saepress
-        form3.TextBox5.Text = saerh
-        form3.SAEON.Checked = saeauto
-        form3.CbMaxPowUnits.Checked = powmaxu
-        form3.TBTagLineInput.Text = tagline
-        form3.TBDynoType.Text = dynotype
-        form3.TBDTMax.Text = dynoMaxTrq
+        Cals.TBInert.Text = inert
+        Cals.TBIeng.Text = inerteng
+        Cals.TBRollerDiam.Text = rollerdiam
+        Cals.TextBox9.Text = speedaf
+        Cals.TextBox8.Text = torqueAF
+        Cals.TextBox1.Text = torqoff
+        Cals.TextBox2.Text = torqfact
+        Cals.TextBox3.Text = frictoff
+        Cals.TextBox4.Text = frictfact
+        Cals.TextBox10.Text = FrictQuad
+        Cals.TextBox7.Text = saetemp
+        Cals.TextBox6.Text = saepress
+        Cals.TextBox5.Text = saerh
+        Cals.SAEON.Checked = saeauto
+        Cals.CbMaxPowUnits.Checked = powmaxu
+        Cals.TBTagLineInput.Text = tagline
+        Cals.TBDynoType.Text = dynotype
+        Cals.TBDTMax.Text = dynoMaxTrq
         TBDynoType.Text = dynotype
-        form3.TBR2L.Text = rpm2L
+        Cals.TBR2L.Text = rpm2L
 
-        form3.TBR2F.Text = rpm2fact
-        form3.TBR2O.Text = rpm2off
-        form3.TBR2A.Text = rpm2av
-        form3.TBRPM1Fact.Text = rpm1fact
+        Cals.TBR2F.Text = rpm2fact
+        Cals.TBR2O.Text = rpm2off
+        Cals.TBR2A.Text = rpm2av
+        Cals.TBRPM1Fact.Text = rpm1fact
 
-        form3.TBGR.Text = gr
-        form3.TBEF.Text = EF
-        form3.CBE.Checked = Elect
-        form3.TBAT.Text = SchT
-        form3.TBAP.Text = SchP
-        form3.TBAR.Text = SchR
-        form3.TBLA1.Text = lowrpm1
-        form3.TBIPA.Text = IPAs
-        form3.TBiPort.Text = IPorts
+        Cals.TBGR.Text = gr
+        Cals.TBEF.Text = EF
+        Cals.CBE.Checked = Elect
+        Cals.TBAT.Text = SchT
+        Cals.TBAP.Text = SchP
+        Cals.TBAR.Text = SchR
+        Cals.TBLA1.Text = lowrpm1
+        Cals.TBIPA.Text = IPAs
+        Cals.TBiPort.Text = IPorts
     End Sub
 
-    Private Sub Button5_click(sender As System.Object, e As System.EventArgs) Handles ButSP.Click
+    Private Sub ButSP_Click(sender As System.Object, e As System.EventArgs) Handles ButSP.Click
         If CB1.Checked = True Then
             sendcmd = "R" & RemCmd.Text
         End If

@@ -12,8 +12,8 @@ Partial Class DynoMonitor
         Dim CCB As Byte() = New Byte(2) {}        '<4 Controller Calibration data, 0=Header>
         CCz = 0
         'Write Control Calibration ------------------------------------------------------------
-        If Val(FcCals.TextBox1.Text) > Bytes2Read Then FcCals.TextBox1.Text = "255"
-        If Val(FcCals.TextBox2.Text) > Bytes2Read Then FcCals.TextBox2.Text = "255"
+        If Val(FcCals.TextBox1.Text) > 255 Then FcCals.TextBox1.Text = "255"
+        If Val(FcCals.TextBox2.Text) > 255 Then FcCals.TextBox2.Text = "255"
         ContCal(1) = Val(FcCals.TextBox1.Text) 'Sample Period
         ContCal(2) = Val(FcCals.TextBox2.Text) 'Sample rate
         ' A Byte cannot be negative, so this only catches 0.
@@ -25,12 +25,12 @@ Partial Class DynoMonitor
             ContCal(2) = 1
             FcCals.TextBox2.Text = "1"
         End If
-        If ContCal(1) > Bytes2Read Then
-            ContCal(1) = Bytes2Read
+        If ContCal(1) > 255 Then
+            ContCal(1) = 255
             FcCals.TextBox1.Text = "255"
         End If
-        If ContCal(2) > Bytes2Read Then
-            ContCal(2) = Bytes2Read
+        If ContCal(2) > 255 Then
+            ContCal(2) = 255
             FcCals.TextBox2.Text = "255"
         End If
 

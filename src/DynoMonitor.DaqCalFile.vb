@@ -402,7 +402,7 @@ Partial Public Class DynoMonitor
     End Sub
 
 
-    Private Sub Aa() Handles DrvCycle.closedW
+    Private Sub DrvCycleClose() Handles DrvCycle.closedW
         ' PerformClick runs the button's Click handler before returning, so that handler still
         ' sees the old driveInd. driveInd becomes 1 only afterwards.
         ButDrvOn.PerformClick()

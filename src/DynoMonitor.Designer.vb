@@ -1489,7 +1489,7 @@ Partial Class DynoMonitor
         Me.Lco.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
         Me.Lco.AutoSize = True
         Me.Lco.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Lco.Location = New System.Drawing.Point(Bytes2Read, 154)
+        Me.Lco.Location = New System.Drawing.Point(255, 154)
         Me.Lco.Name = "Lco"
         Me.Lco.Size = New System.Drawing.Size(30, 13)
         Me.Lco.TabIndex = 139

@@ -669,7 +669,7 @@ Partial Public Class DynoMonitor
             If DrvCycle.Chart1.Series(0).Points.Count > 200 Then
                 DrvCycle.Chart1.Series(0).Points.RemoveAt(0)
             End If
-            If time - tss > tcmax Then Button10_Click(Me, EventArgs.Empty) 'end drive cycle
+            If time - tss > tcmax Then ButDrvOn_Click(Me, EventArgs.Empty) 'end drive cycle
         End If
         If batrun Then
             If bPause = False Then

@@ -28,7 +28,7 @@ Partial Public Class DynoMonitor
     ''' Toggles the OBD scanner window: a second click hides it and closes the port, otherwise the
     ''' port is opened with the scanner settings.
     ''' </summary>
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButOBD.Click
+    Private Sub ButOBD_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButOBD.Click
         Dim sp As String
         If OBD Then
             OBD = False        'hide any open OBD window, close any open com port
@@ -103,7 +103,7 @@ Partial Public Class DynoMonitor
     ''' <summary>
     ''' Steps the setpoint down for the checked mode and clamps it at 0.
     ''' </summary>
-    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BUTDnSP.Click
+    Private Sub BUTDnSP_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BUTDnSP.Click
         Dim temp1 As Single
 
         If CB1.Checked = True Then
@@ -144,7 +144,7 @@ Partial Public Class DynoMonitor
 
     End Sub
 
-    Private Sub z20() Handles FOBD.sendOBD
+    Private Sub ObdSend() Handles FOBD.sendOBD
         ' Scanner commands end with a carriage return.
         OBDport.Write(FOBD.TBOut.Text + Chr(13))
     End Sub
@@ -193,7 +193,7 @@ Partial Public Class DynoMonitor
         powmax = 0
     End Sub
 
-    Private Sub Form1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub DynoMonitor_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         rs.FindAllControls(Me)
     End Sub
 
@@ -202,13 +202,13 @@ Partial Public Class DynoMonitor
     ' unmapped and cannot be stacked, and the chain starts again at each of them, which left the
     ' history chart over TARE, Anotate and the tag line. Raising each child, last first, once the
     ' form is shown puts them back in the designer's order (the .NET Framework has it already).
-    Private Sub Form1_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
+    Private Sub DynoMonitor_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
         For Each c In Panel2.Controls.Cast(Of Control).Reverse.ToList
             c.BringToFront()
         Next
     End Sub
 
-    Private Sub Form1_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+    Private Sub DynoMonitor_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         rs.ResizeAllControls(Me)
     End Sub
 End Class

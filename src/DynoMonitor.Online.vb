@@ -3,7 +3,7 @@ Imports System.IO.Ports
 Imports System.Net.Sockets
 Partial Public Class DynoMonitor
     Inherits System.Windows.Forms.Form
-    Private Sub Button10_Click(sender As Object, e As EventArgs) Handles ButDrvOn.Click
+    Private Sub ButDrvOn_Click(sender As Object, e As EventArgs) Handles ButDrvOn.Click
         If DrvCycle.Visible Then
             DrvCycle.Chart1.Series(0).Points.Clear()
             DrvCycle.Chart1.Series(1).Points.Clear()
@@ -384,7 +384,7 @@ Partial Public Class DynoMonitor
         End With
         PrntDiag.Dispose() : g.Dispose() : screenBMP.Dispose()
     End Sub
-    Private Sub Z2() Handles FPull.Ex
+    Private Sub FpullExit() Handles fpull.Ex
         ' Relays FPull's Ex event to the pull button's click handler.
         ButPull.PerformClick()
     End Sub

@@ -209,7 +209,7 @@ Partial Public Class DynoMonitor
         e.Graphics.DrawLine(Pens.Black, lwx + 1, lwy + twa, llx, lly)
     End Sub
 
-    Private Sub PictureBox3_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs)
+    Private Sub PBG1_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs)
         Dim lwx As Integer = PBG1.Width / 2
         Dim lwy As Integer = PBG1.Height * 0.7 + 6
         Dim lwr As Integer = PBG1.Height * 0.53
@@ -226,7 +226,7 @@ Partial Public Class DynoMonitor
         e.Graphics.DrawLine(Pens.Black, lwx + 1, lwy + twa, llx, lly)
     End Sub
 
-    Private Sub PictureBox4_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs)
+    Private Sub PBG2_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs)
         Dim lwx As Integer = PBG2.Width / 2
         Dim lwy As Integer = PBG2.Height * 0.7 + 6
         Dim lwr As Integer = PBG2.Height * 0.53
@@ -242,7 +242,7 @@ Partial Public Class DynoMonitor
         e.Graphics.DrawLine(Pens.Black, lwx + 1, lwy + twa, llx, lly)
     End Sub
 
-    Private Sub PictureBox5_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs)
+    Private Sub PBG3_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs)
         Dim lwx As Integer = PBG3.Width / 2
         Dim lwy As Integer = PBG3.Height * 0.7 + 6
         Dim lwr As Integer = PBG3.Height * 0.53
@@ -258,7 +258,7 @@ Partial Public Class DynoMonitor
         e.Graphics.DrawLine(Pens.Black, lwx + 1, lwy + twa, llx, lly)
     End Sub
 
-    Private Sub PictureBox6_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs)
+    Private Sub PBG4_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs)
         Dim lwx As Integer = PBG4.Width / 2
         Dim lwy As Integer = PBG4.Height * 0.7 + 6
         Dim lwr As Integer = PBG4.Height * 0.53

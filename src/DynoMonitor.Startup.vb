@@ -813,10 +813,10 @@ Partial Class DynoMonitor
         ann = ""
 
         AddHandler PictureBox2.Paint, AddressOf Me.PictureBox2_Paint
-        AddHandler PBG1.Paint, AddressOf Me.PictureBox3_Paint
-        AddHandler PBG2.Paint, AddressOf Me.PictureBox4_Paint
-        AddHandler PBG3.Paint, AddressOf Me.PictureBox5_Paint
-        AddHandler PBG4.Paint, AddressOf Me.PictureBox6_Paint
+        AddHandler PBG1.Paint, AddressOf Me.PBG1_Paint
+        AddHandler PBG2.Paint, AddressOf Me.PBG2_Paint
+        AddHandler PBG3.Paint, AddressOf Me.PBG3_Paint
+        AddHandler PBG4.Paint, AddressOf Me.PBG4_Paint
         AddHandler fpull.PBSpeedTarg.Paint, AddressOf Me.PbSpeedTarg_Paint
 
 

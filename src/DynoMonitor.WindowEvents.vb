@@ -161,11 +161,11 @@ Partial Public Class DynoMonitor
             frpmfact.TBFact.Text = Str(prpmfactdisp)
         End If
     End Sub
-    Private Sub frpmfactchange1() Handles frpmfact.Setr ' setr transfers radios selection to ratio2 & calls this then
+    Private Sub frpmfactSet() Handles frpmfact.Setr ' setr transfers radios selection to ratio2 & calls this then
         fpull.ButRPMFact.PerformClick()
 
     End Sub
-    Private Sub frpmfactchange2() Handles frpmfact.QuitR
+    Private Sub frpmfactQuit() Handles frpmfact.QuitR
         frpmfact.Hide()
     End Sub
     Private Sub FFPullSetLoad() Handles fpull.goauto
@@ -226,7 +226,7 @@ Partial Public Class DynoMonitor
             FComp.Show()
         End If
     End Sub
-    Private Sub ffullprint() Handles fpull.pprint
+    Private Sub FFpullPrint() Handles fpull.pprint
         Dim bm As System.Drawing.Bitmap
         Dim loc1 As Point
         Dim sav As Graphics = Nothing
@@ -259,7 +259,7 @@ Partial Public Class DynoMonitor
         End If
 
     End Sub
-    Private Sub fAutoFCcal() Handles form3.AFbut
+    Private Sub fAutoFCcal() Handles Cals.AFbut
         temp = MessageBox.Show("Zero Torque and Spin dyno up to high speed." & Chr(13) & "Remove power/clutch Motor/Engine and hit OK" & Chr(13) & "Or Cancel this window to exit.", "Auto Calibrate Friction", MessageBoxButtons.OKCancel)
         If temp = DialogResult.OK Then
             CalBut.PerformClick()
@@ -281,7 +281,7 @@ Partial Public Class DynoMonitor
 
         End If
     End Sub
-    Private Sub GetCC() Handles form3.GetCCbut
+    Private Sub GetCC() Handles Cals.GetCCbut
         Dim b(100) As Byte
         For i = 1 To 100
             ContCal(i) = 0

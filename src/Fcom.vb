@@ -10,12 +10,12 @@ Public Class Fcom
     ''' Cancelling the close keeps this form alive so the main program can show it again and still
     ''' receive its events.
     ''' </summary>
-    Private Sub X(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
+    Private Sub Fcom_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         Me.Hide()
         e.Cancel = True
     End Sub
 
-    Private Sub Button8_Click(sender As System.Object, e As System.EventArgs) Handles Bsave.Click
+    Private Sub Bsave_Click(sender As System.Object, e As System.EventArgs) Handles Bsave.Click
         RaiseEvent ComSet()
     End Sub
 

@@ -539,7 +539,7 @@ Public Class Ftune
 
 
   'zero out error table
-  Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButZeroErr.Click
+  Private Sub ButZeroErr_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButZeroErr.Click
     For i = 1 To xn
       For j = 1 To yn
         Table3(i - 1, j - 1).Value = 0
@@ -558,7 +558,7 @@ Public Class Ftune
   ''' <summary>
   ''' No file is written here, so changes since loading are not saved.
   ''' </summary>
-  Private Sub Button1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButAbort.Click
+  Private Sub ButAbort_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButAbort.Click
     RaiseEvent closeTune()
   End Sub
 

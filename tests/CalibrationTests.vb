@@ -7,7 +7,7 @@ Public Class CalibrationTests
     Shared ReadOnly Inv As Globalization.CultureInfo = Globalization.CultureInfo.InvariantCulture
 
     Shared ReadOnly F As Global.DynoMonitor.DynoMonitor = App.Form
-    Shared ReadOnly Cal As Global.DynoMonitor.Cals = App.Fld(F, "form3")
+    Shared ReadOnly Cal As Global.DynoMonitor.Cals = App.Fld(F, "Cals")
     Shared ReadOnly CC As Global.DynoMonitor.FcCals = App.Fld(F, "FcCals")
 
     <Fact>

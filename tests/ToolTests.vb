@@ -169,7 +169,7 @@ Public Class ToolTests
             ' Set fills every target; Zero clears every correction (their handlers: the form is hidden).
             App.Ui(Sub()
                        t.TBSet.Text = "12.5" : App.Run(t, "Butset_Click", Nothing, EventArgs.Empty)
-                       App.Run(t, "Button1_Click", Nothing, EventArgs.Empty)
+                       App.Run(t, "ButZeroErr_Click", Nothing, EventArgs.Empty)
                    End Sub)
             Assert.Equal(12.5, tt(1, 5, 4))
             Assert.Equal(12.5, App.Ui(Function() CDbl(t.Table1(4, 3).Value)))
