@@ -150,7 +150,7 @@ Partial Public Class DynoMonitor
         'Decrease PWM throttle cmd commnand goes to MainForm to throttle control routine
         TTLCmd.Text = Val(TTLCmd.Text) - 1
         ' Held at 0, so a step down never sends a negative command.
-        If Not Val(TTLCmd.Text < 0) = 0 Then
+        If TTLCmd.Text < 0 Then
             TTLCmd.Text = "0"
         End If
         sendcmd = "P" + LTrim(Str(Int(10 * Val(TTLCmd.Text))))
@@ -161,7 +161,7 @@ Partial Public Class DynoMonitor
         'Increase PWM throttle cmd commnand goes to MainForm to throttle control routine
         TTLCmd.Text = Val(TTLCmd.Text) + 1
         ' Held at 100, which sends at most "P1000".
-        If Not Val(TTLCmd.Text > 100) = 0 Then
+        If TTLCmd.Text > 100 Then
             TTLCmd.Text = "100"
         End If
         sendcmd = "P" + LTrim(Str(Int(10 * Val(TTLCmd.Text))))

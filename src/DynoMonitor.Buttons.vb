@@ -196,8 +196,7 @@ Partial Public Class DynoMonitor
             .Filter = "BAT|*.BAT"
             .Title = "Select Batch File"
         End With
-        Dim result As DialogResult = filed.ShowDialog()
-        If result = DialogResult.OK Then
+        If filed.ShowDialog() = DialogResult.OK Then
             batchname = filed.FileName
             BatchFile.Text = batchname
         End If
@@ -211,8 +210,7 @@ Partial Public Class DynoMonitor
             .Filter = "DRV|*.DRV"
             .Title = "Select Drive Cycle File"
         End With
-        Dim result As DialogResult = filed.ShowDialog()
-        If result = DialogResult.OK Then
+        If filed.ShowDialog() = DialogResult.OK Then
             drvfile = filed.FileName
             drivecyc = filed.FileName
             DrvCycBox.Text = drvfile
@@ -291,9 +289,7 @@ Partial Public Class DynoMonitor
             .Filter = "CSV|*.csv"
             .Title = "Log File to SAVE to"
         End With
-        Dim result As DialogResult = filed.ShowDialog()
-
-        If result = DialogResult.OK Then
+        If filed.ShowDialog() = DialogResult.OK Then
             SaveFile = filed.FileName
             FileClose(2)
             FileOpen(2, SaveFile, OpenMode.Output)
@@ -344,8 +340,7 @@ Partial Public Class DynoMonitor
                 .Filter = "DAT|*.dat"
                 .Title = "Save Data File"
             End With
-            Dim result As DialogResult = filed.ShowDialog()
-            If result = DialogResult.OK Then
+            If filed.ShowDialog() = DialogResult.OK Then
                 datafile = filed.FileName
                 FileClose(4)
                 FileOpen(4, datafile, OpenMode.Output)

@@ -432,7 +432,7 @@ Partial Public Class DynoMonitor
             sendcmd = "R" & RemCmd.Text
         End If
         If CB2.Checked = True Then
-            sendcmd = "T" & (Int(10 * Val(RemCmd.Text)) / 10).ToString("F1").Trim
+            sendcmd = "T" & (Int(10 * Val(RemCmd.Text)) / 10).ToString("F1")
         End If
         If CB3.Checked = True Then
             sendcmd = "S" & Str(Int(gr * Val(RemCmd.Text))).Trim

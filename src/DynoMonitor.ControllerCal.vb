@@ -9,7 +9,6 @@ Partial Class DynoMonitor
     Private Sub Setcals() Handles FcCals.SetCCbut
         'Controller Calibrations =============================================================================
         Dim FcParam As Byte() = New Byte(100) {}
-        Dim CCB As Byte() = New Byte(2) {}        '<4 Controller Calibration data, 0=Header>
         CCz = 0
         'Write Control Calibration ------------------------------------------------------------
         If Val(FcCals.TextBox1.Text) > 255 Then FcCals.TextBox1.Text = "255"

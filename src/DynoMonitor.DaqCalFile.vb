@@ -20,15 +20,12 @@ Partial Public Class DynoMonitor
     Private Sub DaqLoadCal()
         Dim FO As New OpenFileDialog
         
-        Dim res As Windows.Forms.DialogResult
-        
         With FO
             .FileName = daqcalfile
             .DefaultExt = "CSV"
             .Filter = "CSV|*.csv"
             .Title = "Load Calibration File"
-            res = .ShowDialog
-            If res = Windows.Forms.DialogResult.OK Then
+            If .ShowDialog() = Windows.Forms.DialogResult.OK Then
                 daqcalfile = .FileName
                 daqhead = ""
                 If File.Exists(daqcalfile) Then

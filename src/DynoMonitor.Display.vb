@@ -411,7 +411,7 @@ Partial Public Class DynoMonitor
             If SAEBox.Checked = True Then
                 If saecf > 0.9 And saecf < 1.1 Then
                     power = power * saecf
-                    SCF.Text = Str(Val(Int(saecf * 100))) & saechr
+                    SCF.Text = Str(Int(saecf * 100)) & saechr
                 End If
             Else
                 SCF.Text = ""
@@ -590,11 +590,11 @@ Partial Public Class DynoMonitor
             If anafact(3) <> 0 Then Chart3.Series(2).Points.AddXY(time, 100 * (analog(3) - anamin(3)) / (anamax(3) - anamin(3)))
             If anafact(4) <> 0 Then Chart3.Series(3).Points.AddXY(time, 100 * (analog(4) - anamin(4)) / (anamax(4) - anamin(4)))
             If emiss = True Then
-                Chart3.Series(4).Points.AddXY(time, 100 * (eo2 * 1 / 21)) 'O2
-                Chart3.Series(5).Points.AddXY(time, 100 * (eco2 * 1 / 20)) ' CO2
-                Chart3.Series(6).Points.AddXY(time, 100 * (eco * 1 / 10)) 'CO
-                Chart3.Series(7).Points.AddXY(time, 100 * (ehc * 1 / 2500)) 'HC
-                Chart3.Series(8).Points.AddXY(time, 100 * (enox * 1 / 2500)) 'Nox
+                Chart3.Series(4).Points.AddXY(time, 100 * (eo2 / 21)) 'O2
+                Chart3.Series(5).Points.AddXY(time, 100 * (eco2 / 20)) ' CO2
+                Chart3.Series(6).Points.AddXY(time, 100 * (eco / 10)) 'CO
+                Chart3.Series(7).Points.AddXY(time, 100 * (ehc / 2500)) 'HC
+                Chart3.Series(8).Points.AddXY(time, 100 * (enox / 2500)) 'Nox
             End If
             Chart4.Series(0).Points.AddXY(Speed1, torque)
             Chart4.Series(1).Points.AddXY(Speed1, power / (tgrafX * 6.28 / 60)) 'Power
@@ -811,13 +811,13 @@ Partial Public Class DynoMonitor
                     Case "M", "P"
                         ' Sends the letter with cmdval times 10: "P25,5" sends "P250" and then
                         ' waits 5 s.
-                        COMout(Mid(prog(pind), 1, 1) & LTrim(Str((Val(LTrim(Str(cmdval))) * 10))))
+                        COMout(Mid(prog(pind), 1, 1) & LTrim(Str((Val(Str(cmdval)) * 10))))
                         If Mid(prog(pind), 1, 1) = "P" Then
                             ft = cmdval
                         Else
                             fl = cmdval * 10
                         End If
-                        BatText = "Line " & Str(pind) & ": " & Mid(prog(pind), 1, 1) & LTrim(Str((Val(LTrim(Str(cmdval))) * 10)))
+                        BatText = "Line " & Str(pind) & ": " & Mid(prog(pind), 1, 1) & LTrim(Str((Val(Str(cmdval)) * 10)))
                         Tnext = time + dwell
                         pind += 1
                         disptime = True

@@ -375,8 +375,7 @@ Partial Public Class DynoMonitor
             .DefaultExt = "JPG"
             .Filter = "JPG|*.JPG"
             .Title = "Enter Screen Shot File Name"
-            Dim DResult As DialogResult = .ShowDialog()
-            If DResult = Windows.Forms.DialogResult.OK Then
+            If .ShowDialog() = Windows.Forms.DialogResult.OK Then
                 ' The chosen name is kept as the default for the next screenshot.
                 jfile = .FileName
                 screenBMP.Save(jfile, Imaging.ImageFormat.Jpeg)

@@ -98,15 +98,13 @@ Partial Public Class DynoMonitor
         ' If the dialog is cancelled, CalFile stays at the default path and nothing is saved.
         If defaultsupressload = False Then
             Dim DG As SaveFileDialog
-            Dim DResult As DialogResult
             DG = New SaveFileDialog
             With DG
                 .FileName = CalFile
                 .DefaultExt = "CSV"
                 .Filter = "CSV|*.csv"
                 .Title = "Calibration File Suggest C:\Focus directory"
-                DResult = .ShowDialog()
-                If DResult = Windows.Forms.DialogResult.OK Then
+                If .ShowDialog() = Windows.Forms.DialogResult.OK Then
                     CalFile = .FileName
                     savecal()
                 End If
@@ -130,9 +128,6 @@ Partial Public Class DynoMonitor
 
     Private Sub Timer2_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer2.Tick
         Timer2.Stop()
-        Dim elapsedt As TimeSpan = sw.elapsed
-        Dim tmpdur As TimeSpan = elapsedt - tstartWDT
-        Dim tmpdt As Single = tmpdur.TotalMilliseconds / 1000
         ' dogcount goes up after the first prompt, so the baud rate question is asked only once.
         If dogcount = 0 Then
             Dim bef As String

@@ -23,9 +23,7 @@ Partial Class DynoMonitor
                     .Filter = "CSV|*.csv"
                     .Title = "Load Calibration File"
 
-                    Dim vResult As DialogResult = .ShowDialog()
-
-                    If vResult = DialogResult.OK Then
+                    If .ShowDialog() = DialogResult.OK Then
                         CalFile = .FileName
 
                         loadcals()
@@ -858,7 +856,6 @@ Partial Class DynoMonitor
     Friend WithEvents OBDport As New System.IO.Ports.SerialPort
 
     Dim rs As New Resizer
-    Dim sw As Stopwatch = Stopwatch.StartNew()
     Dim ptrq(10) As Double
     Dim ppow(10) As Double
     Dim pm(10) As String

@@ -188,18 +188,16 @@ Partial Public Class DynoMonitor
 
     Private Sub FFPullsave() Handles fpull.psave
         Dim savefd As New SaveFileDialog()
-        Dim result As DialogResult
         With savefd
             .FileName = pfile
             .DefaultExt = "CSV"
             .Filter = "CSV|*.csv"
             .Title = "File to SAVE pulls to"
-            result = .ShowDialog
-            If result = Windows.Forms.DialogResult.OK Then
+            If .ShowDialog() = Windows.Forms.DialogResult.OK Then
                 pfile = .FileName
                 ' A StreamWriter opened on a path overwrites an existing file.
                 Using sw As New StreamWriter(pfile)
-                    sw.WriteLine("Contoso Labs Dynomonitor Torque Curve Data of " & CStr(Now))
+                    sw.WriteLine("Contoso Labs Dynomonitor Torque Curve Data of " & Now)
                     sw.WriteLine(fpull.TextBox1.Text)
                     sw.WriteLine()
                     sw.WriteLine("Run 1," & puts & "," & pups & ",,Run 2,,,,Run 3,,,, Run4")
@@ -282,7 +280,6 @@ Partial Public Class DynoMonitor
         End If
     End Sub
     Private Sub GetCC() Handles Cals.GetCCbut
-        Dim b(100) As Byte
         For i = 1 To 100
             ContCal(i) = 0
         Next

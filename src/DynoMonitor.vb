@@ -77,7 +77,6 @@ Partial Public Class DynoMonitor
     Dim x As Integer
     Dim dogcount As Integer
     Dim tsw As TimeSpan
-    Dim tstartWDT As TimeSpan
     Dim ann As String
     Private pal As Boolean
     ''' <summary>

@@ -221,7 +221,7 @@ Public Class FComp
     ''' Loads a run file into the File 1 group.
     ''' </summary>
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        Dim ofile As OpenFileDialog = New OpenFileDialog()
+        Dim ofile As New OpenFileDialog()
         With ofile
             ' calfile is shared by all three file buttons, so each dialog opens on the last file
             ' chosen by any of them.
@@ -230,8 +230,7 @@ Public Class FComp
             .Filter = "CSV|*.csv"
             .Title = "Pull Data File"
         End With
-        Dim dresult As DialogResult = ofile.ShowDialog()
-        If dresult = Windows.Forms.DialogResult.OK Then
+        If ofile.ShowDialog() = Windows.Forms.DialogResult.OK Then
             calfile = ofile.FileName
             Button1.Text = calfile
             ' The group offset for this file: its checkboxes cb5 to cb8 read pcdat slots 5 to 8.
@@ -241,15 +240,14 @@ Public Class FComp
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
-        Dim ofile As OpenFileDialog = New OpenFileDialog()
+        Dim ofile As New OpenFileDialog()
         With ofile
             .FileName = calfile
             .DefaultExt = "CSV"
             .Filter = "CSV|*.csv"
             .Title = "Pull Data File"
         End With
-        Dim dresult As DialogResult = ofile.ShowDialog()
-        If dresult = Windows.Forms.DialogResult.OK Then
+        If ofile.ShowDialog() = Windows.Forms.DialogResult.OK Then
             calfile = ofile.FileName
             Button2.Text = calfile
             ' File 2 offset; cb9 to cb12 read pcdat slots 9 to 12.
@@ -259,15 +257,14 @@ Public Class FComp
     End Sub
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
-        Dim ofile As OpenFileDialog = New OpenFileDialog()
+        Dim ofile As New OpenFileDialog()
         With ofile
             .FileName = calfile
             .DefaultExt = "CSV"
             .Filter = "CSV|*.csv"
             .Title = "Pull Data File"
         End With
-        Dim dresult As DialogResult = ofile.ShowDialog()
-        If dresult = Windows.Forms.DialogResult.OK Then
+        If ofile.ShowDialog() = Windows.Forms.DialogResult.OK Then
             calfile = ofile.FileName
             Button3.Text = calfile
             ' File 3 offset; cb13 to cb16 read pcdat slots 13 to 16.

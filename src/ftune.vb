@@ -112,8 +112,7 @@ Public Class Ftune
           .DefaultExt = "CSV"
           .Filter = "CSV|*.CSV"
           .Title = "Select Tune Configuration File"
-          Dim result As DialogResult = .ShowDialog()
-          If result = DialogResult.OK Then
+          If .ShowDialog() = DialogResult.OK Then
             DefineGlobals.TuneCal = .FileName
             DefineGlobals.TFirst = False
           End If
@@ -570,8 +569,7 @@ Public Class Ftune
       .DefaultExt = "CSV"
       .Filter = "CSV|*.CSV"
       .Title = "Select file to save Actual and Correction Tables"
-      Dim result As DialogResult = .ShowDialog()
-      If result = DialogResult.OK Then
+      If .ShowDialog() = DialogResult.OK Then
         tablefile = .FileName
         Using sw As New StreamWriter(tablefile)
           sw.WriteLine("Tune Boss Version," & Str(ver))
