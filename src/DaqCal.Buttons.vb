@@ -2,8 +2,6 @@ Partial Public Class DaqCal
     Inherits System.Windows.Forms.Form
 
     Private Sub ButAnaClose_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ButAnaClose.Click
-        ' RaiseEvent calls subscribers synchronously on the UI thread, in the order they
-        ' subscribed. An exception in one skips the rest and escapes this click handler.
         RaiseEvent closePW()
     End Sub
 

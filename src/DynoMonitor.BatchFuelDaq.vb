@@ -31,7 +31,7 @@ Partial Public Class DynoMonitor
             If System.IO.File.Exists(BatchFile.Text) = True Then
                 Dim fdone As Boolean
                 Using reader As System.IO.StreamReader = New System.IO.StreamReader(BatchFile.Text)
-                    'READ BATCH FILE, LOAD PROG ARRARY, OPEN COM1 if it's not alreayd
+                    'READ BATCH FILE, LOAD PROG ARRARY
                     batchname = BatchFile.Text 'save batch file name so it read in quiet mode can be restarted automatically
                     ' The box shows loading progress. batchname keeps the path so the box can be
                     ' restored afterwards.

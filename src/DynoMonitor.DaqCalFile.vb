@@ -40,8 +40,8 @@ Partial Public Class DynoMonitor
 
                             s = reader.ReadLine
                             ' Example: for "Version,2.1" InStr returns 8, so Mid starts at 9 and
-                            ' returns "2.1". A line with no comma makes InStr return 0 and the
-                            ' whole line is taken.
+                            ' returns "2.1". A line with no comma makes InStr return 0 and all
+                            ' but its last character is taken.
                             dver = Mid(s, InStr(s, ",") + 1, Len(s) - 1)
 
                             s = reader.ReadLine

@@ -98,7 +98,7 @@ Partial Public Class DynoMonitor
         End If
 
         'Handles input data and controls main console display
-        If InStr(RXtxt, "Z") = 1 And Len(RXtxt) > 30 And InStr(RXtxt, "!") = 0 And InStr(RXtxt, "<") = 0 And InStr(RXtxt, "?") = 0 Then ' do with all data itorque<>""
+        If InStr(RXtxt, "Z") = 1 And Len(RXtxt) > 30 And InStr(RXtxt, "!") = 0 And InStr(RXtxt, "<") = 0 And InStr(RXtxt, "?") = 0 Then
             'Convert data values
             TextBox1.Text = RXtxt ' display raw data
             ' Frames reaching here start with Z, are over 30 characters and hold none of "!", "<"

@@ -209,9 +209,9 @@ Partial Public Class DynoMonitor
             fpull.Chart1.ChartAreas(0).AxisY2.Minimum = 0
             '-- hp unic 500 - 200 / 2000 - 600 / 5000 - 1200 /10'000 - 2000...
             If Int(10000 * tgrafX * tgrafY * 6.28 / 60000) > 0 Then
-                fpull.Chart1.ChartAreas(0).AxisY2.Maximum = Int(10000 * tgrafX * tgrafY * 6.28 / 60000) / 10000  '2 decimals
+                fpull.Chart1.ChartAreas(0).AxisY2.Maximum = Int(10000 * tgrafX * tgrafY * 6.28 / 60000) / 10000  '4 decimals
             Else
-                fpull.Chart1.ChartAreas(0).AxisY2.Maximum = Int(100 * tgrafX * tgrafY * 6.28 / 60000) / 100  '1 decimals
+                fpull.Chart1.ChartAreas(0).AxisY2.Maximum = Int(100 * tgrafX * tgrafY * 6.28 / 60000) / 100  '2 decimals
             End If
             fpull.Chart1.ChartAreas(0).AxisY2.LabelStyle.Format = "#.##"
             If fpull.CBRPM.Checked = True Or fpull.CBrpm2.Checked = True Then

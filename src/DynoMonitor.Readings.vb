@@ -71,7 +71,7 @@ Partial Public Class DynoMonitor
         savecnt = 0
         danach = 16
         saech = 14
-        barf = False 'Logging messages to file.
+        barf = False 'Batch autorun (BARF).
         powmaxu = True
         tagline = "For More Information Visit: 想要查询更多的信息: WWW.BelviTec.com"
         powmax = 0

@@ -10,10 +10,6 @@ Imports System.Management
 Partial Public Class DynoMonitor
     Inherits System.Windows.Forms.Form
 
-    ''' <summary>
-    ''' Because these are WithEvents, assigning a new instance moves any Handles-clause handlers
-    ''' from the old object to the new one, and setting a field to Nothing detaches them.
-    ''' </summary>
     Private WithEvents fgage As New Fgage
     Private WithEvents daqcal As New DaqCal
     Private WithEvents daqform As New DaqForm

@@ -68,29 +68,15 @@ Partial Public Class DynoMonitor
     Friend WithEvents TBana2 As System.Windows.Forms.TextBox
     Friend WithEvents TBana1 As System.Windows.Forms.TextBox
 
-    ''' <summary>
-    ''' Dim at class level declares Private fields. Numeric fields start at 0, Boolean fields at
-    ''' False, and String fields at Nothing. A String field is not an empty string until assigned,
-    ''' so calling a member on it before then throws.
-    ''' </summary>
     Dim RXtxt As String
     Dim x As Integer
     Dim dogcount As Integer
     Dim tsw As TimeSpan
     Dim ann As String
     Private pal As Boolean
-    ''' <summary>
-    ''' One As clause covers every name in the list, so all seven are Integer.
-    ''' </summary>
     Private panach, pam, psc, plm, pgrafanach, prun, pc As Integer
-    ''' <summary>
-    ''' All nine are Double.
-    ''' </summary>
     Private prpmfact, prpmfactdisp, prpm1, prpm2, prl1, pmxt, pmxr, punit, punitt As Double
     Private p1ins As String
-    ''' <summary>
-    ''' All nine are Double, including PloadSlope despite its different capitalisation.
-    ''' </summary>
     Private pload, pload1, pload2, PloadSlope, ploadstep, ploadtemp, pospeed, pt1, pt2 As Double
     Private precentrpm, precenttrq, paf, prf As Double
     Private PullTargAcell As Double
@@ -278,39 +264,18 @@ Partial Public Class DynoMonitor
     Dim ffuelwt As Single
     Dim FTT As Single
     Dim FuelWt As Double
-    ''' <summary>
-    ''' All four are Double.
-    ''' </summary>
     Dim speedraw, speedrawo, speedrawd, speedrawod As Double
-    ''' <summary>
-    ''' All seven are Double.
-    ''' </summary>
     Dim lowrpm1, Speed1o, speed1od, speed1av, speed1avD, speedaf, speed1d As Double
-    ''' <summary>
-    ''' All nine are Single. Assigning a Double result to them narrows the value and drops precision
-    ''' beyond about seven significant digits.
-    ''' </summary>
     Dim torqued, TorqueRaw, TorqueRawd, torqueo, torqueod, torqueAF, acell, torqueav, torqueavd As Single
     Dim mode As String
-    ''' <summary>
-    ''' setpt, power and powmax are Double, while throttleo is Single. Each As clause applies to the
-    ''' names before it back to the previous As.
-    ''' </summary>
     Dim setpt As Double
     Dim throttleo As Single
     Dim power As Double
     Dim powmaxu As Boolean
     Dim alarm As Integer
     Dim altxt As String
-    ''' <summary>
-    ''' Both are Double. Inside the class this field name hides the TimeOfDay-style Time member of
-    ''' the imported DateAndTime module, so an unqualified time refers to the field.
-    ''' </summary>
     Dim time, timeo As Double
     Dim tctr As Integer
-    ''' <summary>
-    ''' timeav and tstart are Double, and tgrafX, tgxo, tgrafY and tgyo are Single.
-    ''' </summary>
     Dim timeav, tstart As Double, tgrafX, tgxo, tgrafY, tgyo As Single
     Dim daqcalfile As String
     Dim dppr1 As Integer
@@ -391,9 +356,6 @@ Partial Public Class DynoMonitor
     Dim T1 As Boolean
     Dim OLtime As Single
     Dim ODT As Single
-    ''' <summary>
-    ''' The client is Nothing until a connection is created, so any use before then throws.
-    ''' </summary>
     Dim client As TcpClient
     Dim IPAs As String
     Dim IPorts As String

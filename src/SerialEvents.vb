@@ -1,5 +1,5 @@
 ''' <summary>
-''' Mono's SerialPort never raises DataReceived (nor has a ReceivedBytesThreshold). Under Mono,
+''' Mono's SerialPort never raises DataReceived (and throws on ReceivedBytesThreshold). Under Mono,
 ''' Watch raises it for each port, as the .NET Framework does, on a thread of the port's own
 ''' whenever the open port holds bytes. Under the .NET Framework it does nothing.
 ''' It waits until owner's handle is made: before that Mono's Invoke runs the handler's work on the

@@ -162,8 +162,8 @@ Public Class Ftune
             s = sr.ReadLine
             ' Each pass strips the line up to the next comma, and Val then reads only the leading
             ' number. Example: "X Bins,800,1600" gives 800 and then 1600. Once no comma is left,
-            ' InStr returns 0 and Mid returns the line unchanged, so any further bins repeat the
-            ' last value.
+            ' InStr returns 0 and Mid drops the last character, so further bins read the last value
+            ' cut short: 1600, then 160, 16 and 1.
             For i = 1 To xn
               If Len(s) > 1 Then
                 s = Mid(s, InStr(s, ",") + 1, Len(s) - 1)
