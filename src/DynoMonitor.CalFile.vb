@@ -252,7 +252,7 @@ Partial Public Class DynoMonitor
         End Try
     End Sub
     Private WithEvents form2 As New form2
-    Private Sub ca() Handles form2.closeAW
+    Private Sub AnalogClose() Handles form2.closeAW
         closeanalogs()
 
     End Sub
@@ -299,10 +299,10 @@ Partial Public Class DynoMonitor
         form2.Hide()
     End Sub
     Private WithEvents Cals As New Cals
-    Private Sub Ba() Handles Cals.closeCW
+    Private Sub CalsClose() Handles Cals.closeCW
         CalBut.PerformClick()
     End Sub
-    Private Sub Bs() Handles Cals.savecalbut
+    Private Sub CalsSave() Handles Cals.savecalbut
         takecals()
         Dim theDialog1 As New SaveFileDialog
         With theDialog1
@@ -317,7 +317,7 @@ Partial Public Class DynoMonitor
         End If
         theDialog1 = Nothing
     End Sub
-    Private Sub Bl() Handles Cals.Loadcalbut
+    Private Sub CalsLoad() Handles Cals.Loadcalbut
         Dim theDialog2 As New OpenFileDialog
         With theDialog2
             .FileName = CalFile

@@ -299,7 +299,7 @@ Partial Public Class DynoMonitor
             HABSFC = HABSFC * 0.9 + (0.1) * bsfc
 
             'call tuning screen if open
-            If Ftune.Visible = True Then Ftune.main()
+            If Ftune.Visible = True Then Ftune.AddReading()
 
             'Deal with OBD
             If OBD = True And OBDport.IsOpen Then obdprocess()

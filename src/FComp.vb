@@ -4,7 +4,7 @@
 ''' on Chart1 and its analog channel on Chart2; unticking clears them.
 ''' </summary>
 Public Class FComp
-    Dim calfile As String
+    Dim pullfile As String
     Dim trq(4), pwr(4) As String
     ''' <summary>
     ''' pcdat is indexed (slot, column, sample): column 1 is plotted as X, columns 2, 3 and 4 as
@@ -223,16 +223,16 @@ Public Class FComp
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Dim ofile As New OpenFileDialog()
         With ofile
-            ' calfile is shared by all three file buttons, so each dialog opens on the last file
+            ' pullfile is shared by all three file buttons, so each dialog opens on the last file
             ' chosen by any of them.
-            .FileName = calfile
+            .FileName = pullfile
             .DefaultExt = "CSV"
             .Filter = "CSV|*.csv"
             .Title = "Pull Data File"
         End With
         If ofile.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            calfile = ofile.FileName
-            Button1.Text = calfile
+            pullfile = ofile.FileName
+            Button1.Text = pullfile
             ' The group offset for this file: its checkboxes cb5 to cb8 read pcdat slots 5 to 8.
             ldindx = 4
             loadpulls()
@@ -242,14 +242,14 @@ Public Class FComp
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         Dim ofile As New OpenFileDialog()
         With ofile
-            .FileName = calfile
+            .FileName = pullfile
             .DefaultExt = "CSV"
             .Filter = "CSV|*.csv"
             .Title = "Pull Data File"
         End With
         If ofile.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            calfile = ofile.FileName
-            Button2.Text = calfile
+            pullfile = ofile.FileName
+            Button2.Text = pullfile
             ' File 2 offset; cb9 to cb12 read pcdat slots 9 to 12.
             ldindx = 8
             loadpulls()
@@ -259,14 +259,14 @@ Public Class FComp
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         Dim ofile As New OpenFileDialog()
         With ofile
-            .FileName = calfile
+            .FileName = pullfile
             .DefaultExt = "CSV"
             .Filter = "CSV|*.csv"
             .Title = "Pull Data File"
         End With
         If ofile.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            calfile = ofile.FileName
-            Button3.Text = calfile
+            pullfile = ofile.FileName
+            Button3.Text = pullfile
             ' File 3 offset; cb13 to cb16 read pcdat slots 13 to 16.
             ldindx = 12
             loadpulls()
@@ -691,13 +691,13 @@ Public Class FComp
     End Sub
 
     ''' <summary>
-    ''' Reads calfile as DynoMonitor's pull save writes it: five header lines, then 100 rows of RPM,
+    ''' Reads pullfile as DynoMonitor's pull save writes it: five header lines, then 100 rows of RPM,
     ''' torque, power and analog for runs 1 to 4, into pcdat slots ldindx + 1 to ldindx + 4, and
     ''' shows those runs' peaks.
     ''' </summary>
     Private Sub loadpulls()
         Dim f() As String
-        Using sr As New System.IO.StreamReader(calfile)
+        Using sr As New System.IO.StreamReader(pullfile)
             For i = 1 To 5
                 sr.ReadLine()
             Next i

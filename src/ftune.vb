@@ -95,7 +95,7 @@ Public Class Ftune
   End Sub
 #Region "FTune form Configuration"
   Public Sub MyForm_VisibleChanged(ByVal sender As Object, ByVal e As EventArgs) Handles Me.VisibleChanged
-    ' main() does nothing while this is False, so live readings cannot touch the grids while they
+    ' AddReading() does nothing while this is False, so live readings cannot touch the grids while they
     ' are rebuilt.
     Ready = False
     If Me.Visible Then
@@ -295,7 +295,7 @@ Public Class Ftune
     Next i
     Ready = True
   End Sub
-  Public Sub main()
+  Public Sub AddReading()
     'Call setting the buttons to find the right data and fill arrives with incomeing data
     If Ready Then
       Select Case Mid(xch, 1, 1)
@@ -525,13 +525,13 @@ Public Class Ftune
   ''' <summary>
   ''' Closing the config form runs the same read-back as pressing Configure again.
   ''' </summary>
-  Private Sub z1() Handles FtuneCal.closeTunecal
+  Private Sub TuneCalClose() Handles FtuneCal.closeTunecal
     BCfg.PerformClick()
   End Sub
   ''' <summary>
   ''' Abort on the config form hides it without reading anything back.
   ''' </summary>
-  Private Sub z2() Handles FtuneCal.aborttunecal
+  Private Sub TuneCalAbort() Handles FtuneCal.aborttunecal
     FtuneCal.Hide()
   End Sub
 #End Region

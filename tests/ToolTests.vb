@@ -39,7 +39,7 @@ Public Class ToolTests
         Return App.Ui(Function()
                           Dim s = G.Speed1, th = G.throttle, a = G.analog(1)
                           G.Speed1 = x : G.throttle = y * 10 : G.analog(1) = z
-                          App.Run(t, "main")
+                          App.Run(t, "AddReading")
                           G.Speed1 = s : G.throttle = th : G.analog(1) = a
                           Return New Integer() {App.Fld(t, "xind"), App.Fld(t, "yind")}
                       End Function)
