@@ -187,12 +187,12 @@ Partial Public Class DynoMonitor
     End Sub
 
     Private Sub EStop_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EStop.Click
-        'Send Estop Command (x) to Controller
+        'Send Estop Command (X) to Controller
         COMout("X")
     End Sub
 
     Private Sub AlarmReset_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AlarmReset.Click
-        'Send Alarm Reset command y to controller
+        'Send Alarm Reset command x to controller
         COMout("x") : fa = 0
     End Sub
 
@@ -289,7 +289,7 @@ Partial Public Class DynoMonitor
 
 
     Private Sub DaqFormClose() Handles daqform.closeQW
-        'SUb is kicked off when form is closed, turns off Data Aquistion and closes CAl Form
+        'Kicked off by the DAQ window's Close button, turns Data Aquistion off or on again
         ButDaq.PerformClick()
     End Sub
 
@@ -297,7 +297,7 @@ Partial Public Class DynoMonitor
         'Starts or restarts DAQ by opening COM port with  data from DAQ unit
         Dim s As String
         Dim arg As String
-        If Not daqon Then 'Currently off - Start DAQ, open COM port #3
+        If Not daqon Then 'Currently off - Start DAQ, open its COM port
             'first get list of available com ports (note not all may be available)
             serports = ""
             For Each s In My.Computer.Ports.SerialPortNames
@@ -362,7 +362,7 @@ Partial Public Class DynoMonitor
 
 
     Private Sub DaqCalClose() Handles daqcal.closePW
-        ' exit ACTION called when exiting master window
+        ' called by the DAQ calibration window's Close button
         DaqCalBut.PerformClick()
     End Sub
 
@@ -373,7 +373,7 @@ Partial Public Class DynoMonitor
 
     Private Sub DaqCalBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DaqCalBut.Click
         'Shows or hides opens DaqCal form
-        If daqcal.Visible Then 'Only active when form is leaving focus, done via shown/hiddne 
+        If daqcal.Visible Then
             daqcompt = Val(daqcal.DPBox.Text)
             ' danach is read first because it bounds the channel loop.
             danach = Val(daqcal.DCBox.Text)

@@ -10,8 +10,7 @@ Partial Public Class DynoMonitor
         If System.IO.File.Exists(CalFile) Then
             Dim myFileInfo As New System.IO.FileInfo(CalFile)
             Dim myDirectoryInfo As String = myFileInfo.DirectoryName
-            Dim sFileName As String = myFileInfo.Name
-            tempstr = sFileName
+            tempstr = myFileInfo.Name
             If InStr(tempstr, ".") <> 0 Then
                 tempstr = Mid(tempstr, 1, InStr(tempstr, ".") - 1) & "BAK" & ".CSV"
             Else

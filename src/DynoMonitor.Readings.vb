@@ -19,8 +19,8 @@ Partial Public Class DynoMonitor
         'SET EACH ITEM ON THE SCREEN TO A DEFAULT VALUE, USUALLY ZERO
         ver = "Default"
         mass = 120 'MASS
-        diam = 0.4 'ROLLER DIAMETER in Meters for MPH
-        ppr = 20 'MOUNTIing PULLS OF THE BAR CODE
+        diam = 0.4 'WHEEL DIAMETER in Meters for MPH
+        ppr = 20 'PULSES PER REVOLUTION
         rpm1fact = 1 'rpm1 is Dyno Speed
         gr = 1 'GEAR RATIO
         torqoff = 0 'TORQUE CALIBRATION
@@ -50,8 +50,8 @@ Partial Public Class DynoMonitor
             anamax(i) = 999
         Next i
 
-        tgrafX = 10000 'GRAFF TIME
-        tgrafY = 100 'GRAFF SECONDs
+        tgrafX = 10000 'GRAPH MAX RPM
+        tgrafY = 100 'GRAPH MAX TORQUE
         timeav = 0.25 'seconds running average
 
         drivecyc = "ECER40.DRV" 'Drive Cycle File Name

@@ -646,8 +646,7 @@ Partial Class DynoMonitor
         If System.IO.File.Exists(SaveFile) Then
             fi = New System.IO.FileInfo(SaveFile)
             filedir = fi.DirectoryName
-            Dim fname As String = fi.Name
-            tempstr = fname
+            tempstr = fi.Name
             If InStr(tempstr, ".") Then
                 tempstr = Mid(tempstr, 1, InStr(tempstr, ".") - 1) & "BAK.CSV"
 
