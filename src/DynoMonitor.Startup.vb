@@ -914,5 +914,5 @@ Partial Class DynoMonitor
     Dim OBDat(40) As Single
     Dim testb(100) As Integer
     Dim combaud(20) As Integer
-    Dim ReadBuf(255) As Byte
+    Dim ReadBuf(Bytes2Read) As Byte
 End Class
