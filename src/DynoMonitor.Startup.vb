@@ -6,15 +6,12 @@ Partial Class DynoMonitor
     Public Sub New()
         ' This call is required by the Windows Form Designer.
         InitializeComponent()
-
-        For i = 0 To My.Application.CommandLineArgs.Count - 1
-        Next
         CalFile = "C:\Brightline\DynoCal.CSV" 'default file name is running monitor
         If My.Application.CommandLineArgs.Count > 0 Then
             If My.Application.CommandLineArgs.Item(0) = "Chose" Or My.Application.CommandLineArgs.Item(0) = "CHOSE" Or My.Application.CommandLineArgs.Item(0) = "chose" Then
 
                 ' Open Menu to load file
-                Dim vOpenFileDialog As OpenFileDialog = New OpenFileDialog()
+                Dim vOpenFileDialog As New OpenFileDialog()
 
                 With vOpenFileDialog
 
