@@ -289,7 +289,7 @@ Partial Public Class DynoMonitor
 
 
     Private Sub DaqFormClose() Handles daqform.closeQW
-        'Kicked off by the DAQ window's Close button, turns Data Aquistion off or on again
+        'Kicked off by the DAQ window's Close button, turns Data Aquistion off
         ButDaq.PerformClick()
     End Sub
 
